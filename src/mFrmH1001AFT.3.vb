@@ -318,9 +318,8 @@ Partial Public Class mFrmH1001AFT
         End With
 
         '' タブ表示設定
-        Dim tco As mFrmH1001AFT = New mFrmH1001AFT
-        tco.Tab顧客.DrawMode = TabDrawMode.OwnerDrawFixed
-        AddHandler tco.Tab顧客.DrawItem, AddressOf tco.TabCon_Draw
+        Me.Tab顧客.DrawMode = TabDrawMode.OwnerDrawFixed
+        AddHandler Me.Tab顧客.DrawItem, AddressOf TabCon_Draw
         TabPageInfo1.FreeSelection = New FrmFreeSelection
 
     End Sub

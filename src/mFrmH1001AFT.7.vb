@@ -264,7 +264,7 @@ Partial Public Class mFrmH1001AFT
                 ' A history row is written only when the point balance changed.
                 If intOld <> intNew Then
                     .mintSysDate = Format(Now, "yyyyMMdd")
-                    .mintSysTime = Format(Now, "HHmmdd")
+                    .mintSysTime = Format(Now, "HHmmss")
 
                     '2007/10/09 売上合計履歴枝番処理の修正
                     .mintMoniterSEQ = mintMoniterSEQ
@@ -296,7 +296,7 @@ Partial Public Class mFrmH1001AFT
                     End With
                     With .mudtT(1)
                         .intKYKSO = 0
-                        .intUTIME = Format(Now, "HHmmdd")
+                        .intUTIME = Format(Now, "HHmmss")
                         .intDKUBN = 28
 
                         .DecDATA1 = intOld
