@@ -105,7 +105,6 @@ Namespace Global.clsURTZ
                 Return True
             Catch ex As Exception
                 If mobjcommDB IsNot Nothing Then mobjcommDB.psbログ出力ERR(mstrPGMID, cmd.CommandText & " : " & ex.Message, Nothing)
-                If mtrnOracle IsNot Nothing Then mtrnOracle.Rollback()
                 Return False
             Finally
                 mlstCmd.Clear()
