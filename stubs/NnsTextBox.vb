@@ -88,6 +88,8 @@ Namespace Global.NnsTextBox
             Select Case NnsMode
                 Case USE_MODE.NML
                     t = t.Replace(",", "")
+                    ' 空欄は 0 が範囲内なら 0（呼出側は CInt/CDec で読むため）
+                    If t = "" AndAlso NnsMinValue <= 0 Then t = "0"
                     If t <> "" Then
                         Dim dec As Decimal
                         If Not Decimal.TryParse(t, NumberStyles.AllowLeadingSign Or NumberStyles.AllowDecimalPoint,
