@@ -168,6 +168,10 @@ Public Class TabPageInfo
         lbl自由名5.Text = Nothing
         lbl自由名6.Text = Nothing
         lbl自由名7.Text = Nothing
+        ' The choices of the customer shown before are dropped too, so a new one starts with none.
+        For intMain As Integer = 91 To 97
+            FreeSelection.SetKmfSubData(intMain, New List(Of Integer))
+        Next
 
         lbl保有数1.Text = Nothing
         lbl保有数2.Text = Nothing

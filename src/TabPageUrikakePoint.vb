@@ -289,10 +289,10 @@ Public Class TabPageUrikakePoint
             txtサイト４.Text = Format(.mintSITE4, "#0")
             txt売掛残高.Text = Format(.mdecURIZAN, "##,###,##0")
 
-            ' Capture the old point total before the lines below overwrite the text box. It is
-            ' read back with commas stripped, so "1,200" becomes 1200, and an empty box becomes 0.
+            ' The old point total is the record's own, except for a migration card, where it is the
+            ' total shown before the lines below overwrite the box (commas stripped, empty = 0).
             gintPoint_IKOU = .mintPOINT
-            gintPoint_Old = CInt(Val(Replace(txt最終ﾎﾟｲﾝﾄ.Text, ",", "")))
+            gintPoint_Old = If(gblnIkouKyaku, CInt(Val(Replace(txt最終ﾎﾟｲﾝﾄ.Text, ",", ""))), .mintPOINT)
             ' Any gintIkouPoint value other than 1, 2 or 3 leaves the shown points unchanged.
             If gblnIkouKyaku = True Then
                 '移行カードの時のみ

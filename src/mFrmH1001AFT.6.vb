@@ -115,8 +115,8 @@ Partial Public Class mFrmH1001AFT
             ' This is kept as the starting value for the point history written when a migrated
             ' record is retired.
             gintPoint_IKOU = .mintPOINT
-            ' This is read before the point tab receives the record below, so it holds the value
-            ' the tab showed until now. Change and delete log it as the old points.
+            ' This is the value the tab showed until now. The point tab replaces it below with the
+            ' record's own points, except for a migration card; change and delete log it as the old points.
             gintPoint_Old = TabPageUrikakePoint1.Txt最終ﾎﾟｲﾝﾄText
         End With
 

@@ -177,12 +177,14 @@ Namespace Global.clsKMF
             Return fnc実行(modレコード.fncUPDATE("KMF", mudtKMF(0), {"KAISYA", "CCD"}, mcnnMate)) > 0
         End Function
 
-        ''' <summary>mudtKMF(0) の会社・顧客コードの KMF 行を物理削除。</summary>
+        ''' <summary>mudtKMF(0) の会社・顧客コードの KMF 行を物理削除し、その検索用コピー(SKMF)も消す。</summary>
         Public Function Fnc消去処理() As Boolean
             Dim cmd As New OracleCommand("DELETE FROM KMF WHERE KAISYA = :KAISYA AND CCD = :CCD", mcnnMate)
             cmd.Parameters.Add(New OracleParameter("KAISYA", mudtKMF(0).mintKAISYA))
             cmd.Parameters.Add(New OracleParameter("CCD", mudtKMF(0).mlngCCD))
-            Return fnc実行(cmd) > 0
+            If fnc実行(cmd) <= 0 Then Return False
+            cmd.CommandText = "DELETE FROM SKMF WHERE KAISYA = :KAISYA AND CCD = :CCD"
+            Return fnc実行(cmd) >= 0
         End Function
 
         ' 更新系 SQL を実行して件数を返す(エラー時 -1)
