@@ -412,14 +412,14 @@ Partial Public Class mFrmH1001AFT
             .ShowDialog()
             If .mblnOutFlag = True Then
 
-                glngIni担当者 = .mlngOutCD
-                Me.CntHP.mcntHP_NAME(8) = Format(glngIni担当者, "#0")
+                Me.CntHP.mcntHP_NAME(8) = Format(.mlngOutCD, "#0")
 
                 Call subTANTO_Get(True)
                 Call subFkey_Function()
                 Call Me.CntHP.mcntHP_Disp()
                 Call Me.CntFP.cntsubFP_Disp(1)
             Else
+                Me.CntHP.mcntHP_NAME(8) = Format(glngIni担当者, "#0")
                 Call subFkey_Function()
             End If
         End With

@@ -45,6 +45,9 @@ Namespace Global.frmMASTER_GET
             Me.ShowInTaskbar = False
             Me.ClientSize = New Size(520, 400)
 
+            dgvList.Name = "dgvList"
+            btnOK.Name = "btnOK"
+            btnCancel.Name = "btnCancel"
             With dgvList
                 .Dock = DockStyle.Fill
                 .ReadOnly = True
