@@ -462,8 +462,8 @@ Public Class Frm顧客検索
     End Sub
 
     Private Sub Frm顧客検索_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
-        ' The master picker is released when the dialog closes. The postcode helper stays: on Mono,
-        ' Close after DialogResult validates the fields again, and txt郵便_Validated still uses it.
+        ' The helpers created in the constructor are released when the dialog closes.
+        mobjZIPMF = Nothing
         mFrmMs_Get = Nothing
     End Sub
 End Class
