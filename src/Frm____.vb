@@ -241,6 +241,7 @@ Public Class Frm顧客検索
     End Sub
 
     Private Sub txt郵便_Validated(sender As Object, e As EventArgs) Handles txt郵便.Validated
+        If Me.mobjZIPMF Is Nothing Then Exit Sub ' Mono validates every box again on a close after FormClosed
         With Me.mobjZIPMF
             'マスタクラス呼び出し（郵便番号）
             .sub_Clear_All()

@@ -88,7 +88,7 @@ Namespace Global.H1060MT
         Private Function fnc郵便番号_登録(ByVal strNM1 As String, ByVal strNM2 As String) As Boolean
             Dim objCommDB As New clsCommDB.mclsCommDB
             Try
-                objCommDB.mstrPATH = Application.StartupPath
+                objCommDB.mstrPATH = AppDomain.CurrentDomain.BaseDirectory.TrimEnd("/"c, "\"c)
                 If objCommDB.pfc共通開始(Nothing) = False OrElse objCommDB.pfcDBOpen() = False Then
                     MessageBox.Show("データベースに接続できませんでした。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     Return False

@@ -293,12 +293,12 @@ INSERT INTO TANTO (KAISYA, CD, NM, PASSWORD, TLEVEL) VALUES (1, 1, '山田 太�
 INSERT INTO TANTO (KAISYA, CD, NM, PASSWORD, TLEVEL) VALUES (1, 2, '佐藤 花子', 5678, 1);
 
 -- SNAME 999: settings where the default would not do
--- 46 自動採番, 147 移行 (F11 in new mode), 149 顧客店舗DM (F23), 155 ポイント修正 type 1,
+-- 46 自動採番, 147 移行 (F11 in new mode), 149 顧客店舗DM (F23), 155 ポイント修正 type 1 (VALUE2 1 = stamp the dates),
 -- 176 消去 (F20), 198 移行時の最終買上日/ポイント (1 = take the old customer's), 235 自由区分名を SNAME から
 INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1, VALUE2) VALUES (1, 999, 46, '自動採番', 1, 0);
 INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1, VALUE2) VALUES (1, 999, 147, '移行制御', 1, 0);
 INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1, VALUE2) VALUES (1, 999, 149, '顧客店舗DM', 1, 0);
-INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1, VALUE2) VALUES (1, 999, 155, 'ポイント修正', 1, 0);
+INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1, VALUE2) VALUES (1, 999, 155, 'ポイント修正', 1, 1);
 INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1, VALUE2) VALUES (1, 999, 176, '顧客消去', 1, 0);
 INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1, VALUE2) VALUES (1, 999, 198, '移行日付ポイント', 1, 1);
 INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1, VALUE2) VALUES (1, 999, 235, '自由区分名', 1, 0);
