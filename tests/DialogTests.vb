@@ -74,7 +74,7 @@ Public Class DialogTests
             Dim intRows As Integer
             Answering(Sub() Key(frm, 11), handler:=Once(
                 Sub(dlg)
-                    Ctl(Of TextBox)(dlg, "txt名前").Text = "鈴木"
+                    Ctl(Of TextBox)(dlg, "txt名前").Text = "鈴木花"
                     Ctl(Of RadioButton)(dlg, "rbn名前方一致").Checked = True
                     CType(dlg, Frm顧客検索).CntFP.cntFkey_Down_Chk(11)
                     intRows = Ctl(Of DataGridView)(dlg, "dgvBody").RowCount
@@ -210,6 +210,7 @@ Public Class DialogTests
     Public Sub OutputWithoutCustomersWritesNoFile()
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Try
+            Exec("DELETE FROM KMF")
             Dim strFolder As String = Path.Combine(gobjCommDB.mstrPATH, "CSV")
             If Directory.Exists(strFolder) Then Directory.Delete(strFolder, True)
             Answering(Sub() Key(frm, 9), handler:=Once(Sub(dlg) Press(dlg, "出力")))
