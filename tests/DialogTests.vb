@@ -41,26 +41,18 @@ Public Class DialogTests
         Pump()
     End Sub
 
-    ''' <summary>Types into a box and leaves it for the header panel, as the form itself does after F11.</summary>
-    Private Shared Sub Type(ByVal frm As mFrmH1001AFT, ByVal box As Control, ByVal strText As String)
-        box.Focus()
-        box.Text = strText
-        frm.CntHP.Focus()
-        Pump()
-    End Sub
-
     ''' <summary>Reads a customer in change mode (F7, then the code).</summary>
     Private Shared Sub Change(ByVal frm As mFrmH1001AFT, ByVal lngCCD As Long)
         Key(frm, 7)
-        Answering(Sub() Type(frm, Ctl(Of Control)(frm, "txt顧客コード"), CStr(lngCCD)))
+        Answering(Sub() EnterToHeader(frm, Ctl(Of Control)(frm, "txt顧客コード"), CStr(lngCCD)))
     End Sub
 
     ''' <summary>F6 with a new code, then an unknown postcode on the Main tab (enables F15).</summary>
     Private Shared Function NewWithUnknownPostcode(ByVal frm As mFrmH1001AFT) As Control
         Key(frm, 6)
-        Answering(Sub() Type(frm, Ctl(Of Control)(frm, "txt顧客コード"), "31"))
+        Answering(Sub() EnterToHeader(frm, Ctl(Of Control)(frm, "txt顧客コード"), "31"))
         Dim txtZip As Control = Ctl(Of Control)(frm.TabPageMain1, "txt郵便番号")
-        Answering(Sub() Type(frm, txtZip, "1500001"))
+        Answering(Sub() EnterToHeader(frm, txtZip, "1500001"))
         Assert.Equal({"郵便番号は未登録です。"}, glstMessages)
         Return txtZip
     End Function
@@ -123,7 +115,7 @@ Public Class DialogTests
             Assert.Equal("東京都渋谷区", txt住所1.Text)
             Assert.Equal("神宮前", Rows("SELECT NM2 FROM ZIPMF WHERE CD = 1500001").Rows(0)(0))
             txt住所1.Text = ""
-            Answering(Sub() Type(frm, txtZip, "1500001"))
+            Answering(Sub() EnterToHeader(frm, txtZip, "1500001"))
             Assert.Empty(glstMessages)
             Assert.Equal("東京都渋谷区", txt住所1.Text)
         Finally

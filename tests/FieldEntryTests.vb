@@ -6,14 +6,6 @@ Public Class FieldEntryTests
         Return Ctl(Of NnsTextBox.NnsTextBox)(parent, strName)
     End Function
 
-    ''' <summary>Types into a box and leaves it as Return on the customer code does: focus to the header panel.</summary>
-    Private Sub EnterToHeader(ByVal frm As mFrmH1001AFT, ByVal box As Control, ByVal strText As String)
-        box.Focus()
-        box.Text = strText
-        frm.CntHP.Focus()
-        Pump()
-    End Sub
-
     ''' <summary>A new customer on the Main tab, as after typing an unknown code in free mode.</summary>
     Private Function NewCustomer(ByVal frm As mFrmH1001AFT) As NnsTextBox.NnsTextBox
         Dim txtCode As NnsTextBox.NnsTextBox = Box(frm, "txt顧客コード")

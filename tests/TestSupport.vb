@@ -88,6 +88,14 @@ Friend Module TestSupport
         Pump()
     End Sub
 
+    ''' <summary>Types into a box and leaves it as Return on the customer code does: focus to the header panel.</summary>
+    Public Sub EnterToHeader(ByVal frm As mFrmH1001AFT, ByVal box As Control, ByVal strText As String)
+        box.Focus()
+        box.Text = strText
+        frm.CntHP.Focus()
+        Pump()
+    End Sub
+
     ''' <summary>Rows of the program's database for a query with :P0, :P1 … bound to the values.</summary>
     Public Function Rows(ByVal strSql As String, ByVal ParamArray values() As Object) As DataTable
         Dim cmd As New OracleCommand(strSql, gobjCommDB.mcnnMate)
