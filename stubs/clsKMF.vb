@@ -231,11 +231,10 @@ Namespace Global.clsKMF
             Return rec
         End Function
 
-        ' 値をパラメータ用に(Nothing の文字列は ""、Decimal は Double)
+        ' 値をパラメータ用に(Nothing の文字列は "")
         Private Function fnc値(fi As FieldInfo, rec As ValueType) As Object
             Dim v As Object = fi.GetValue(rec)
             If fi.FieldType Is GetType(String) AndAlso v Is Nothing Then Return ""
-            If TypeOf v Is Decimal Then Return CDbl(v)
             Return v
         End Function
 

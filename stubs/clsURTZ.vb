@@ -153,7 +153,6 @@ Namespace Global.clsURTZ
         End Sub
 
         Private Sub subP(cmd As OracleCommand, strName As String, objValue As Object)
-            If TypeOf objValue Is Decimal Then objValue = CDbl(objValue)
             cmd.Parameters.Add(New OracleParameter(strName, objValue))
         End Sub
 
