@@ -230,12 +230,12 @@ Partial Class FrmFreeSelection
         'SEL
         '
         Me.SEL.DataPropertyName = "SEL"
-        Me.SEL.FalseValue = "0"
+        Me.SEL.FalseValue = False
         Me.SEL.Frozen = True
         Me.SEL.HeaderText = "選択*"
         Me.SEL.Name = "SEL"
         Me.SEL.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.Automatic
-        Me.SEL.TrueValue = "1"
+        Me.SEL.TrueValue = True
         Me.SEL.Width = 50
         '
         'FrmFreeSelection

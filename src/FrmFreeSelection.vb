@@ -82,6 +82,7 @@ Public Class FrmFreeSelection
         ' The grid edits a copy, so the cached table only changes when the user confirms; Cancel
         ' or F1 leaves the previous selection as it was.
         dtAdd = dt.Clone
+        dtAdd.Columns("SEL").DataType = GetType(Boolean)
 
         ' Rows are copied through DefaultView, so the grid shows them in the view's order.
         For Each drv In dt.DefaultView
@@ -258,6 +259,7 @@ Public Class FrmFreeSelection
     End Sub
 
     Private Sub cmd選択_Click(sender As System.Object, e As System.EventArgs) Handles cmd選択.Click
+        dgvFree.EndEdit()
         Me.DialogResult = DialogResult.OK
         Me.Close()
     End Sub

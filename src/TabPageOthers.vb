@@ -195,10 +195,9 @@ Public Class TabPageOthers
 
             With dr
                 If .HasRows = True Then
-                    ' Only the first row is read, so the list holds at most one code.
-                    If .Read Then
+                    While .Read
                         GetKikaTr.Add(CInt(dr("CD")))
-                    End If
+                    End While
                 End If
                 .Close()
             End With

@@ -456,6 +456,12 @@ Partial Public Class mFrmH1001AFT
 
 
     Public Sub SelectNextTabPage(page As TabPage)
+        ' 離れる項目はそのページの中で次の項目へ移してチェックする（Mono の TabControl はチェックせずにページを替える）
+        Dim pnl As ContainerControl = CType(Tab顧客.SelectedTab.Controls(0), ContainerControl)
+        If pnl.ContainsFocus Then
+            pnl.SelectNextControl(pnl.ActiveControl, True, True, True, True)
+            If NnsTextBox.NnsTextBox.NnsErrValueSh Then Exit Sub
+        End If
         Tab顧客.SelectTab(page)
     End Sub
 

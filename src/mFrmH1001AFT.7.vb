@@ -355,6 +355,7 @@ Partial Public Class mFrmH1001AFT
                 ' no last code is returned, the box is left unchanged.
                 mlngCCD = .mlngCCd + 1
                 txt顧客コード.Text = Format(mlngCCD, "#0")
+                txt顧客コード.Focus()
                 CntHP.Focus()
 
             End If

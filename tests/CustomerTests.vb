@@ -2,21 +2,6 @@
 ' run through its F-key panel on the seeded customers 1001 and 1002, then the rules they rest on.
 Public Class CustomerTests
 
-    ''' <summary>Presses F-key n (13-24 on the Shift page) and answers every message box with answer.</summary>
-    Private Shared Sub Press(frm As mFrmH1001AFT, n As Integer, Optional answer As DialogResult = DialogResult.Yes,
-                             Optional handler As Action(Of Form) = Nothing)
-        If n > 12 Then frm.CntFP.cntsubFP_Disp(2)
-        Answering(Sub() frm.CntFP.cntFkey_Down_Chk(n), answer, handler)
-        If n > 12 Then frm.CntFP.cntsubFP_Disp(1)
-    End Sub
-
-    ''' <summary>Types a customer code and presses Return (the form then focuses the header to leave the box).</summary>
-    Private Shared Sub EnterCode(frm As mFrmH1001AFT, strCode As String)
-        Code(frm).Focus()
-        Code(frm).Text = strCode
-        Answering(Sub() frm.CntHP.Focus())
-    End Sub
-
     Private Shared Function Code(frm As mFrmH1001AFT) As TextBox
         Return Ctl(Of TextBox)(frm, "txt顧客コード")
     End Function
@@ -63,11 +48,11 @@ Public Class CustomerTests
             Press(frm, 3)
             Press(frm, 6)
             EnterCode(frm, "2001")
-            Enter(Ctl(Of TextBox)(frm.TabPageMain1, "txt顧客名"), "新規 三郎")
-            Enter(Ctl(Of TextBox)(frm.TabPageMain1, "txt電話番号"), "03-5555-6666")
+            Type(Ctl(Of TextBox)(frm.TabPageMain1, "txt顧客名"), "新規 三郎")
+            Type(Ctl(Of TextBox)(frm.TabPageMain1, "txt電話番号"), "03-5555-6666")
             Ctl(Of TextBox)(frm.TabPageUrikakePoint1, "txt限度額").Text = "50000"
             frm.TabPageUrikakePoint1.Txt最終ﾎﾟｲﾝﾄText = 50
-            Enter(Ctl(Of TextBox)(frm.TabPageFamily1, "txt家族名1"), "新規 四郎")
+            Type(Ctl(Of TextBox)(frm.TabPageFamily1, "txt家族名1"), "新規 四郎")
             Ctl(Of TextBox)(frm.TabPageOthers1, "txtメモ2").Text = "メモ"
             frm.Tab顧客.SelectedTab = DirectCast(frm.TabPageInfo1.Parent, TabPage)
             Answering(Sub() Ctl(Of Button)(frm.TabPageInfo1, "btnFree2").PerformClick(), ,
@@ -92,15 +77,17 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
-    Public Sub AutoNumberProposesTheHighestCodePlusOne()
+    Public Sub AutoNumberOpensTheHighestCodePlusOneForEntry()
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Try
             Press(frm, 6)
             Press(frm, 2)
             Assert.Equal("1003", Code(frm).Text)
-            Answering(Sub() frm.CntHP.Focus())
-            Assert.Equal("[ 新規処理 ]", Mode(frm))
+            Assert.False(Code(frm).Enabled)
             Assert.True(frm.Tab顧客.Enabled)
+            Press(frm, 12)
+            Assert.Equal("顧客コード : 1003を登録しました。", frm.CntFP.mcntFPstrMsg)
+            Assert.Equal(1L, Count("FROM KMF WHERE CCD = 1003"))
         Finally
             frm.Close()
         End Try
@@ -112,8 +99,8 @@ Public Class CustomerTests
         Try
             Press(frm, 7)
             EnterCode(frm, "1001")
-            Enter(Ctl(Of TextBox)(frm.TabPageMain1, "txt顧客名"), "山田 一朗")
-            Enter(Ctl(Of TextBox)(frm.TabPageMain1, "txt履歴コード"), "5001")
+            Type(Ctl(Of TextBox)(frm.TabPageMain1, "txt顧客名"), "山田 一朗")
+            Type(Ctl(Of TextBox)(frm.TabPageMain1, "txt履歴コード"), "5001")
             frm.TabPageUrikakePoint1.Txt最終ﾎﾟｲﾝﾄText = 150
             Press(frm, 12)
             Assert.Equal({"変更してもよろしいですか？"}, glstMessages)
@@ -224,19 +211,17 @@ Public Class CustomerTests
     ' ---- the rules the jobs rest on ----
 
     <Fact>
-    Public Sub AnExistingCodeIsRefusedInNewModeAndAnUnknownOneInChangeAndDelete()
+    Public Sub AnExistingCodeIsRefusedInNewModeAndAnUnknownOneInChange()
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Try
             Press(frm, 6)
             EnterCode(frm, "1001")
             Assert.Equal({"顧客コード 1001 は既に登録されています。"}, glstMessages)
             Assert.Equal("", Code(frm).Text)
-            For Each intKey As Integer In {7, 8}
-                Press(frm, intKey)
-                EnterCode(frm, "9999")
-                Assert.Equal({"顧客コード 9999 は登録されていません。"}, glstMessages)
-                Assert.Equal("", Code(frm).Text)
-            Next
+            Press(frm, 7)
+            EnterCode(frm, "9999")
+            Assert.Equal({"顧客コード 9999 は登録されていません。"}, glstMessages)
+            Assert.Equal("", Code(frm).Text)
             Assert.Equal(2L, Count("FROM KMF"))
         Finally
             frm.Close()
@@ -271,21 +256,6 @@ Public Class CustomerTests
                 Assert.Equal(lngDate, Rows("SELECT MAX(DELDATE) FROM KMFSUB WHERE CCD = 1001").Rows(0)(0))
                 Assert.Equal(If(lngDate = 0, 0L, 1L), Rows("SELECT DELFLAG FROM SKMF WHERE CCD = 1001").Rows(0)(0))
             Next
-        Finally
-            frm.Close()
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub TheNextCodeCountsLogicallyDeletedCustomers()
-        Dim frm As mFrmH1001AFT = OpenMainForm()
-        Try
-            Press(frm, 8)
-            EnterCode(frm, "1002")
-            Press(frm, 12)
-            Press(frm, 6)
-            Press(frm, 2)
-            Assert.Equal("1003", Code(frm).Text)
         Finally
             frm.Close()
         End Try

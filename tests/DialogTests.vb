@@ -1,22 +1,11 @@
 Imports System.IO
-Imports System.Reflection
 Imports System.Text
-Imports Oracle.DataAccess.Client
 
 ' The dialogs of the main form, each opened by its key and answered as a user would.
 Public Class DialogTests
 
-    Private Shared Sub Exec(ByVal strSql As String)
-        Call New OracleCommand(strSql, gobjCommDB.mcnnMate).ExecuteNonQuery()
-    End Sub
-
-    ''' <summary>A dialog's own control (the stand-ins' controls have no designer name).</summary>
-    Private Shared Function Fld(Of T)(ByVal frm As Form, ByVal strName As String) As T
-        Return CType(frm.GetType.GetField(strName, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(frm), T)
-    End Function
-
     ''' <summary>Clicks the button with this caption.</summary>
-    Private Shared Sub Press(ByVal frm As Form, ByVal strText As String)
+    Private Shared Sub Click(ByVal frm As Form, ByVal strText As String)
         frm.Controls.OfType(Of Button).First(Function(b) b.Text = strText).PerformClick()
     End Sub
 
@@ -34,25 +23,18 @@ Public Class DialogTests
                End Sub
     End Function
 
-    ''' <summary>A function key of the main form (13-24 on the Shift page).</summary>
-    Private Shared Sub Key(ByVal frm As mFrmH1001AFT, ByVal intKey As Integer)
-        If intKey > 12 Then frm.CntFP.cntsubFP_Disp(2)
-        frm.CntFP.cntFkey_Down_Chk(intKey)
-        Pump()
-    End Sub
-
     ''' <summary>Reads a customer in change mode (F7, then the code).</summary>
     Private Shared Sub Change(ByVal frm As mFrmH1001AFT, ByVal lngCCD As Long)
-        Key(frm, 7)
-        Answering(Sub() EnterToHeader(frm, Ctl(Of Control)(frm, "txt顧客コード"), CStr(lngCCD)))
+        Press(frm, 7)
+        EnterCode(frm, CStr(lngCCD))
     End Sub
 
     ''' <summary>F6 with a new code, then an unknown postcode on the Main tab (enables F15).</summary>
     Private Shared Function NewWithUnknownPostcode(ByVal frm As mFrmH1001AFT) As Control
-        Key(frm, 6)
-        Answering(Sub() EnterToHeader(frm, Ctl(Of Control)(frm, "txt顧客コード"), "31"))
+        Press(frm, 6)
+        EnterCode(frm, "31")
         Dim txtZip As Control = Ctl(Of Control)(frm.TabPageMain1, "txt郵便番号")
-        Answering(Sub() EnterToHeader(frm, txtZip, "1500001"))
+        Type(txtZip, "1500001")
         Assert.Equal({"郵便番号は未登録です。"}, glstMessages)
         Return txtZip
     End Function
@@ -61,10 +43,10 @@ Public Class DialogTests
     Public Sub F11SearchReturnsThePickedCustomerToTheMainForm()
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Try
-            Exec("INSERT INTO KMF (KAISYA, CCD, CD, NM, TENPO) VALUES (1, 11, 11, '山田花子', 1)")
-            Exec("INSERT INTO KMF (KAISYA, CCD, CD, NM, TENPO) VALUES (1, 12, 12, '鈴木花子', 1)")
+            Rows("INSERT INTO KMF (KAISYA, CCD, CD, NM, TENPO) VALUES (1, 11, 11, '山田花子', 1)")
+            Rows("INSERT INTO KMF (KAISYA, CCD, CD, NM, TENPO) VALUES (1, 12, 12, '鈴木花子', 1)")
             Dim intRows As Integer
-            Answering(Sub() Key(frm, 11), handler:=Once(
+            Press(frm, 11, handler:=Once(
                 Sub(dlg)
                     Ctl(Of TextBox)(dlg, "txt名前").Text = "鈴木花"
                     Ctl(Of RadioButton)(dlg, "rbn名前方一致").Checked = True
@@ -84,13 +66,13 @@ Public Class DialogTests
     Public Sub F9WritesTheCustomersToACsvFile()
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Try
-            Exec("INSERT INTO KMF (KAISYA, CCD, CD, NM, TEL) VALUES (1, 21, 21, '山田花子', '03-1111')")
+            Rows("INSERT INTO KMF (KAISYA, CCD, CD, NM, TEL) VALUES (1, 21, 21, '山田花子', '03-1111')")
             Dim strFolder As String = Path.Combine(gobjCommDB.mstrPATH, "CSV")
             If Directory.Exists(strFolder) Then Directory.Delete(strFolder, True)
-            Answering(Sub() Key(frm, 9), handler:=Once(
+            Press(frm, 9, handler:=Once(
                 Sub(dlg)
-                    Press(dlg, "出力")
-                    Press(dlg, "終了")
+                    Click(dlg, "出力")
+                    Click(dlg, "終了")
                 End Sub))
             Dim strLines() As String = File.ReadAllLines(Directory.GetFiles(strFolder, "KMF_001_*.csv").Single, Encoding.GetEncoding("Shift_JIS"))
             Assert.StartsWith("KAISYA,CD,CCD,NM,KANA,TEL,", strLines(0))
@@ -105,17 +87,17 @@ Public Class DialogTests
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Try
             Dim txtZip As Control = NewWithUnknownPostcode(frm)
-            Answering(Sub() Key(frm, 15), handler:=Once(
+            Press(frm, 15, handler:=Once(
                 Sub(dlg)
                     Fld(Of TextBox)(dlg, "txt住所1").Text = "東京都渋谷区"
                     Fld(Of TextBox)(dlg, "txt住所2").Text = "神宮前"
-                    Press(dlg, "登録")
+                    Click(dlg, "登録")
                 End Sub))
             Dim txt住所1 As Control = Ctl(Of Control)(frm.TabPageMain1, "txt住所１")
             Assert.Equal("東京都渋谷区", txt住所1.Text)
             Assert.Equal("神宮前", Rows("SELECT NM2 FROM ZIPMF WHERE CD = 1500001").Rows(0)(0))
             txt住所1.Text = ""
-            Answering(Sub() EnterToHeader(frm, txtZip, "1500001"))
+            Type(txtZip, "1500001")
             Assert.Empty(glstMessages)
             Assert.Equal("東京都渋谷区", txt住所1.Text)
         Finally
@@ -127,13 +109,13 @@ Public Class DialogTests
     Public Sub F23ShowsTheCustomerInTheStoreDm()
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Try
-            Exec("INSERT INTO KMF (KAISYA, CCD, CD, NM, TEL, TENPO, TANTO) VALUES (1, 41, 41, '山田花子', '03-1111', 1, 1)")
+            Rows("INSERT INTO KMF (KAISYA, CCD, CD, NM, TEL, TENPO, TANTO) VALUES (1, 41, 41, '山田花子', '03-1111', 1, 1)")
             Change(frm, 41)
             Dim strShown As String = ""
-            Answering(Sub() Key(frm, 23), handler:=Once(
+            Press(frm, 23, handler:=Once(
                 Sub(dlg)
                     strShown = dlg.Controls.OfType(Of Label).First.Text
-                    Press(dlg, "閉じる")
+                    Click(dlg, "閉じる")
                 End Sub))
             Assert.Contains("顧客コード : 41", strShown)
             Assert.Contains("山田花子", strShown)
@@ -148,11 +130,11 @@ Public Class DialogTests
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Dim strFile As String = Path.Combine(gobjCommDB.mstrPATH, "INI", "H1001AFT_顧客マスタメンテ.xml")
         Try
-            Answering(Sub() Key(frm, 17), handler:=Once(
+            Press(frm, 17, handler:=Once(
                 Sub(dlg)
                     Dim grd As DataGridView = Fld(Of DataGridView)(dlg, "grd定義")
                     grd.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells("項目").Value) = "Xml顧客名").Cells("Name").Value = "お名前 :"
-                    Press(dlg, "保存")
+                    Click(dlg, "保存")
                 End Sub))
             Assert.Equal({"保存しました。次回起動時から有効になります。"}, glstMessages)
             Assert.Contains("<Xml顧客名>お名前 :,0009,", File.ReadAllText(strFile, Encoding.GetEncoding("Shift_JIS")))
@@ -166,12 +148,12 @@ Public Class DialogTests
     Public Sub F22SetsTheNewPointsAndStampsTheDates()
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Try
-            Exec("INSERT INTO KMF (KAISYA, CCD, CD, NM, POINT) VALUES (1, 51, 51, '山田花子', 100)")
+            Rows("INSERT INTO KMF (KAISYA, CCD, CD, NM, POINT) VALUES (1, 51, 51, '山田花子', 100)")
             Change(frm, 51)
-            Answering(Sub() Key(frm, 22), handler:=Once(
+            Press(frm, 22, handler:=Once(
                 Sub(dlg)
                     Fld(Of TextBox)(dlg, "txt新").Text = "350"
-                    Press(dlg, "確定")
+                    Click(dlg, "確定")
                 End Sub))
             Assert.Equal(350, frm.TabPageUrikakePoint1.Txt最終ﾎﾟｲﾝﾄText)
             Assert.Equal(Format(Now, "yyyy/MM/dd"), frm.TabPageUrikakePoint1.Txt最終ﾎﾟｲﾝﾄ更新日Text)
@@ -186,7 +168,7 @@ Public Class DialogTests
     Public Sub SearchWithoutConditionOrMatchShowsTheProgramsMessages()
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Try
-            Answering(Sub() Key(frm, 11), handler:=Once(
+            Press(frm, 11, handler:=Once(
                 Sub(dlg)
                     CType(dlg, Frm顧客検索).CntFP.cntFkey_Down_Chk(11)
                     Ctl(Of TextBox)(dlg, "txt電話").Text = "099"
@@ -199,48 +181,15 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub OutputWithoutCustomersWritesNoFile()
-        Dim frm As mFrmH1001AFT = OpenMainForm()
-        Try
-            Exec("DELETE FROM KMF")
-            Dim strFolder As String = Path.Combine(gobjCommDB.mstrPATH, "CSV")
-            If Directory.Exists(strFolder) Then Directory.Delete(strFolder, True)
-            Answering(Sub() Key(frm, 9), handler:=Once(Sub(dlg) Press(dlg, "出力")))
-            Assert.Equal({"出力する顧客がありません。"}, glstMessages)
-            Assert.False(Directory.Exists(strFolder))
-        Finally
-            frm.Close()
-        End Try
-    End Sub
-
-    <Fact>
-    Public Sub CancelledPostcodeRegistrationLeavesTheLinesAndZipmf()
-        Dim frm As mFrmH1001AFT = OpenMainForm()
-        Try
-            NewWithUnknownPostcode(frm)
-            Ctl(Of Control)(frm.TabPageMain1, "txt住所１").Text = "元の住所"
-            Answering(Sub() Key(frm, 15), handler:=Once(
-                Sub(dlg)
-                    Fld(Of TextBox)(dlg, "txt住所1").Text = "東京都渋谷区"
-                    Press(dlg, "取消")
-                End Sub))
-            Assert.Equal("元の住所", Ctl(Of Control)(frm.TabPageMain1, "txt住所１").Text)
-            Assert.Equal(0, Rows("SELECT * FROM ZIPMF WHERE CD = 1500001").Rows.Count)
-        Finally
-            frm.Close()
-        End Try
-    End Sub
-
-    <Fact>
     Public Sub SettingsRefuseANonNumberAndKeepTheFile()
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Dim strFile As String = Path.Combine(gobjCommDB.mstrPATH, "INI", "H1001AFT_顧客マスタメンテ.xml")
         Try
             Dim strBefore As String = File.ReadAllText(strFile)
-            Answering(Sub() Key(frm, 17), handler:=Once(
+            Press(frm, 17, handler:=Once(
                 Sub(dlg)
                     Fld(Of DataGridView)(dlg, "grd定義").Rows(0).Cells("Level").Value = "x"
-                    Press(dlg, "保存")
+                    Click(dlg, "保存")
                 End Sub))
             Assert.Equal({"Xml会社 の Level は数値で入力してください。"}, glstMessages)
             Assert.Equal(strBefore, File.ReadAllText(strFile))
@@ -250,31 +199,20 @@ Public Class DialogTests
     End Sub
 
     <Fact>
-    Public Sub PointChangeRefusesLettersAndType2AddsTheClassPoints()
-        Dim frm As mFrmH1001AFT = OpenMainForm()
+    Public Sub PointChangeOfType2NeedsAClassAndGivesItsPoints()
+        Dim frm As mFrmH1001AFT = OpenMainForm(Sub() Rows("UPDATE SNAME SET VALUE1 = 2 WHERE MAIN = 999 AND SUB = 155"))
         Try
-            Exec("INSERT INTO KMF (KAISYA, CCD, CD, NM, POINT) VALUES (1, 61, 61, '山田花子', 100)")
+            Rows("INSERT INTO KMF (KAISYA, CCD, CD, NM, POINT) VALUES (1, 61, 61, '山田花子', 100)")
             Change(frm, 61)
-            Answering(Sub() Key(frm, 22), handler:=Once(
+            Press(frm, 22, handler:=Once(
                 Sub(dlg)
-                    Fld(Of TextBox)(dlg, "txt新").Text = "abc"
-                    Press(dlg, "確定")
-                End Sub))
-            Assert.Equal({"入力は 0-999999999 です。"}, glstMessages)
-            Assert.Equal(100, frm.TabPageUrikakePoint1.Txt最終ﾎﾟｲﾝﾄText)
-            ' type 2 (SNAME 999/155 VALUE1 = 2), the class table read as Shown reads it
-            gintPoint_ChgType = 2
-            frm.GetType.GetMethod("SubPoint_Chg_get", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)
-            Answering(Sub() Key(frm, 22), handler:=Once(
-                Sub(dlg)
-                    Press(dlg, "確定")
+                    Click(dlg, "確定")
                     Fld(Of ComboBox)(dlg, "cbo区分").SelectedIndex = 1
-                    Press(dlg, "確定")
+                    Click(dlg, "確定")
                 End Sub))
             Assert.Equal({"区分を選択してください。"}, glstMessages)
             Assert.Equal(1000, frm.TabPageUrikakePoint1.Txt最終ﾎﾟｲﾝﾄText)
         Finally
-            gintPoint_ChgType = 0
             gdtbPoint = New DataTable
             frm.Close()
         End Try

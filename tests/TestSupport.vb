@@ -12,8 +12,8 @@ Friend Module TestSupport
 
     ''' <summary>A fresh start on a new database file, with the module's objects as the program creates them. The
     ''' test host's folder is not the program's, so the test opens the database as a calling menu does (Load's
-    ''' second branch).</summary>
-    Public Function OpenMainForm() As mFrmH1001AFT
+    ''' second branch). setup runs on the database before the form loads.</summary>
+    Public Function OpenMainForm(Optional ByVal setup As Action = Nothing) As mFrmH1001AFT
         If gobjCommDB IsNot Nothing Then gobjCommDB.mcnnMate.Close()
         IO.File.Delete(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DB", "H1001AFT.db"))
         gobjCommDB = New clsCommDB.mclsCommDB
@@ -32,6 +32,7 @@ Friend Module TestSupport
         gobjFrm郵便 = New H1060MT.frmH1060MT
         gobj顧客JAN = New cls共通.mClsＪＡＮ管理
         GFrm元号変換 = New Frm元号変換
+        If setup IsNot Nothing Then setup()
         Dim frm As New mFrmH1001AFT
         frm.Show()
         Pump()
@@ -80,20 +81,42 @@ Friend Module TestSupport
         Return DirectCast(parent.Controls.Find(strName, True)(0), T)
     End Function
 
-    ''' <summary>Types text into a box and leaves it, as the user does with Tab.</summary>
-    Public Sub Enter(ByVal box As Control, ByVal strText As String)
-        box.Focus()
-        box.Text = strText
-        box.FindForm().SelectNextControl(box, True, True, True, True)
-        Pump()
+    ''' <summary>A dialog's own control or value by its member name (the stand-ins' controls have no designer name).</summary>
+    Public Function Fld(Of T)(ByVal obj As Object, ByVal strName As String) As T
+        Dim flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance
+        Dim fi As FieldInfo = obj.GetType.GetField(strName, flags)
+        Return CType(If(fi IsNot Nothing, fi.GetValue(obj), obj.GetType.GetProperty(strName, flags).GetValue(obj)), T)
+    End Function
+
+    ''' <summary>Presses function key n of the main form (13-24 on the Shift page), answering what it opens.</summary>
+    Public Sub Press(ByVal frm As mFrmH1001AFT, ByVal n As Integer, Optional ByVal answer As DialogResult = DialogResult.Yes,
+                     Optional ByVal handler As Action(Of Form) = Nothing)
+        If n > 12 Then frm.CntFP.cntsubFP_Disp(2)
+        Answering(Sub() frm.CntFP.cntFkey_Down_Chk(n), answer, handler)
+        If n > 12 Then frm.CntFP.cntsubFP_Disp(1)
     End Sub
 
-    ''' <summary>Types into a box and leaves it as Return on the customer code does: focus to the header panel.</summary>
-    Public Sub EnterToHeader(ByVal frm As mFrmH1001AFT, ByVal box As Control, ByVal strText As String)
+    ''' <summary>A key pressed in a box, as Windows hands it on: the box's command keys, then the form (KeyPreview),
+    ''' then the box; what it opens is answered.</summary>
+    Public Sub PressKey(ByVal box As Control, ByVal key As Keys, Optional ByVal handler As Action(Of Form) = Nothing)
+        box.Focus()
+        Dim mi As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
+        Answering(Sub()
+                      Dim msg As Message = Message.Create(box.Handle, &H100, New IntPtr(key), IntPtr.Zero)
+                      If Not box.PreProcessMessage(msg) Then mi.Invoke(box, New Object() {msg})
+                  End Sub, , handler)
+    End Sub
+
+    ''' <summary>Types a value into a box and presses Return.</summary>
+    Public Sub Type(ByVal box As Control, ByVal strText As String, Optional ByVal handler As Action(Of Form) = Nothing)
         box.Focus()
         box.Text = strText
-        frm.CntHP.Focus()
-        Pump()
+        PressKey(box, Keys.Return, handler)
+    End Sub
+
+    ''' <summary>Types a customer code in the main form and presses Return.</summary>
+    Public Sub EnterCode(ByVal frm As mFrmH1001AFT, ByVal strCode As String)
+        Type(Ctl(Of Control)(frm, "txt顧客コード"), strCode)
     End Sub
 
     ''' <summary>Rows of the program's database for a query with :P0, :P1 … bound to the values.</summary>

@@ -1,4 +1,4 @@
--- H1001AFT: schema and seed of the SQLite stand-in for the Oracle database (data.md §12).
+-- H1001AFT: schema and seed of the SQLite stand-in for the Oracle database.
 -- Loaded by clsCommDB.pfcDBOpen when the database file named in the settings does not exist:
 -- statements are split at a ';' that ends a line. Numbers are INTEGER (NUMERIC where VB reads Decimal);
 -- text columns turn NULL into '' (Oracle's '' is NULL, and its || treats NULL as '').
@@ -354,6 +354,7 @@ INSERT INTO SNAME (KAISYA, MAIN, SUB, NM, VALUE1, VALUE2) VALUES (1, 89, 4, 'パ
 INSERT INTO ZIPMF (CD, NM1, NM2) VALUES (1000001, '東京都千代田区', '千代田');
 INSERT INTO ZIPMF (CD, NM1, NM2) VALUES (5300001, '大阪府大阪市北区', '梅田');
 INSERT INTO KIKAMF (KAISYA, TENPO, CD, NM, STRDATE, ENDDATE) VALUES (1, 0, 1, '春の感謝祭', 20250301, 20250331);
+INSERT INTO KIKAMF (KAISYA, TENPO, CD, NM, STRDATE, ENDDATE) VALUES (1, 0, 2, '夏の大売出し', 20250701, 20250731);
 
 -- 顧客 1001, 1002 (with their SKMF copies; 1001 has a 自由区分 and a family row),
 -- SNAME 999/63: customer labels are JAN-13 starting with 2 (2 + 11-digit code + check digit)
@@ -366,3 +367,4 @@ INSERT INTO KMFSUB (KAISYA, CCD, MAIN, SUB, VALUE1, SETDATE) VALUES (1, 1001, 91
 INSERT INTO KMFSUB (KAISYA, CCD, MAIN, SUB, NM, NM3, VALUE1, SETDATE) VALUES (1, 1001, 2, 1, '山田 花子', '妻', 19800505, 20240401);
 -- 顧客 1001 in campaign 1
 INSERT INTO KIKATR (KAISYA, KUBN, CODE, CD) VALUES (1, 1, 1001, 1);
+INSERT INTO KIKATR (KAISYA, KUBN, CODE, CD) VALUES (1, 1, 1001, 2);
