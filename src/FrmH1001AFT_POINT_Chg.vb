@@ -74,11 +74,9 @@ Public Class FrmH1001AFT_POINT_Chg
         cbo区分.Items.Clear()
         If mintPoint_ChgType = 2 Then
             '換算表 (SUB:VALUE1) を一覧にする
-            If mdtbPoint IsNot Nothing AndAlso mdtbPoint.Columns.Contains("SUB") AndAlso mdtbPoint.Columns.Contains("VALUE1") Then
-                For Each dr As DataRow In mdtbPoint.Rows
-                    cbo区分.Items.Add(Format(CInt(dr("SUB")), "0") & " : " & Format(CInt(dr("VALUE1")), "#,##0") & " P")
-                Next
-            End If
+            For Each dr As DataRow In mdtbPoint.Rows
+                cbo区分.Items.Add(Format(CInt(dr("SUB")), "0") & " : " & Format(CInt(dr("VALUE1")), "#,##0") & " P")
+            Next
             cbo区分.Enabled = True
             txt新.ReadOnly = True
         Else

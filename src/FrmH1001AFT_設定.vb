@@ -75,10 +75,6 @@ Public Class FrmH1001AFT_設定
     Private Sub FrmH1001AFT_設定_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         mstrFile = fnc定義ファイル()
         Try
-            If Not File.Exists(mstrFile) Then
-                '無ければ FormDefineXml が既定値で作成する
-                Dim objDef As New FormDefineXml(gobjCommDB)
-            End If
             Using objSR As New StreamReader(mstrFile, Shift_JIS)
                 mxml画面定義 = CType(serializer.Deserialize(objSR), FormDefineXml.XmlData)
             End Using

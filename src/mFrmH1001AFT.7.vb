@@ -327,8 +327,6 @@ Partial Public Class mFrmH1001AFT
 
         If blnSaveFlg Then
             mtrnOracle.Commit()
-        Else
-            mtrnOracle.Rollback()
         End If
         objURTZ = Nothing
 

@@ -54,11 +54,7 @@ Namespace Global.FrmKMF_Out
 
         ''' <summary>出力フォルダ (設定の CSV 書込フォルダ、相対パスは実行フォルダから)</summary>
         Private Function fnc出力先() As String
-            Dim strPath As String = ""
-            If CommDB IsNot Nothing Then
-                strPath = CStr(CommDB.Xml初期設定.XmlCSV_WRITE_PATH)
-            End If
-            strPath = If(strPath, "").Trim
+            Dim strPath As String = If(CStr(CommDB.Xml初期設定.XmlCSV_WRITE_PATH), "").Trim
             If Not Path.IsPathRooted(strPath) Then strPath = Path.Combine(If(CommDB.mstrPATH, ""), strPath)
             Return strPath
         End Function
@@ -99,7 +95,7 @@ Namespace Global.FrmKMF_Out
                     Loop
                 End Using
             Catch ex As Exception
-                CommDB.psbログ出力ERR("FrmKMF_Out", strSQL, Nothing)
+                CommDB.psbログ出力ERR("FrmKMF_Out", strSQL, ex)
                 MessageBox.Show("顧客マスタを読み込めません。" & vbNewLine & ex.Message, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Exit Sub
             End Try

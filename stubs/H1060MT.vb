@@ -1,7 +1,6 @@
 ' Stand-in for the maker's postcode-registration program (H1060MT): shows the postcode and address lines it was
 ' given; OK registers them in ZIPMF (through Oracle.DataAccess.Client on its own connection) and hands them back,
 ' Cancel hands back the lines unchanged.
-Imports System.Text
 Imports Oracle.DataAccess.Client
 
 Namespace Global.H1060MT
@@ -13,8 +12,6 @@ Namespace Global.H1060MT
         Public intZip_CD As Integer         '郵便番号 (1234567)
         Public strZip_Name_1 As String = "" '住所１
         Public strZip_Name_2 As String = "" '住所２
-
-        Private Const MAX_BYTE As Integer = 80  'ZIPMF.NM1/NM2
 
         Private lbl郵便 As New Label
         Private txt住所1 As New TextBox
@@ -64,20 +61,6 @@ Namespace Global.H1060MT
         Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
             Dim strNM1 As String = txt住所1.Text.Trim
             Dim strNM2 As String = txt住所2.Text.Trim
-            Dim sjis As Encoding = Encoding.GetEncoding("Shift_JIS")
-            If intZip_CD <= 0 OrElse intZip_CD > 9999999 Then
-                MessageBox.Show("郵便番号が正しくありません。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                Exit Sub
-            End If
-            If strNM1 = "" Then
-                MessageBox.Show("住所－１を入力してください。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                txt住所1.Focus()
-                Exit Sub
-            End If
-            If sjis.GetByteCount(strNM1) > MAX_BYTE OrElse sjis.GetByteCount(strNM2) > MAX_BYTE Then
-                MessageBox.Show("住所は " & MAX_BYTE & " バイト以内で入力してください。", "注意", MessageBoxButtons.OK, MessageBoxIcon.Warning)
-                Exit Sub
-            End If
             If Not fnc郵便番号_登録(strNM1, strNM2) Then Exit Sub
             strZip_Name_1 = strNM1
             strZip_Name_2 = strNM2

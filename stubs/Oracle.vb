@@ -8,7 +8,6 @@ Namespace Global.Oracle.DataAccess.Client
 
     ''' <summary>接続（SQLite のファイル）。コマンドは開いているトランザクションの中で実行される</summary>
     Public Class OracleConnection
-        Implements IDisposable
 
         Private Shared mblnFunc登録 As Boolean = False
         Friend mcnnSqlite As SqliteConnection
@@ -21,15 +20,6 @@ Namespace Global.Oracle.DataAccess.Client
         Public Sub New(ByVal connectionString As String)
             mstrConnectionString = connectionString
         End Sub
-
-        Public Property ConnectionString As String
-            Get
-                Return mstrConnectionString
-            End Get
-            Set(value As String)
-                mstrConnectionString = value
-            End Set
-        End Property
 
         Public ReadOnly Property State As ConnectionState
             Get
@@ -68,10 +58,6 @@ Namespace Global.Oracle.DataAccess.Client
             mtrnOpen = New OracleTransaction(Me, mcnnSqlite.BeginTransaction())
             Return mtrnOpen
         End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Close()
-        End Sub
     End Class
 
     ''' <summary>ローカルトランザクション</summary>
@@ -124,7 +110,6 @@ Namespace Global.Oracle.DataAccess.Client
 
     ''' <summary>SQL 文。Transaction に何が入っていても接続のトランザクションで実行する</summary>
     Public Class OracleCommand
-        Implements IDisposable
 
         Public Property CommandText As String = ""
         Public Property Connection As OracleConnection
@@ -191,9 +176,6 @@ Namespace Global.Oracle.DataAccess.Client
             Next
             Return String.Join("", strPart)
         End Function
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-        End Sub
     End Class
 
     ''' <summary>結果セット（DataTable.Load で読める DbDataReader）</summary>

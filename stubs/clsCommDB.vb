@@ -200,8 +200,4 @@ Namespace Global.clsCommDB
         End Function
     End Class
 
-    ''' <summary>プログラムが Imports するだけのクラス</summary>
-    Public Class clsCommDB
-    End Class
-
 End Namespace

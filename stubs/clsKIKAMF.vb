@@ -7,9 +7,6 @@ Namespace Global.clsKIKAMF
 
         ' 企画 1行分
         Public Structure Data
-            Public mintKAISYA As Integer
-            Public mintTENPO As Integer
-            Public mintCD As Integer
             Public mstrNM As String
             Public mintSTRDATE As Integer
             Public mintENDDATE As Integer
@@ -37,7 +34,7 @@ Namespace Global.clsKIKAMF
 
         ' (mintKaisya, mintTenpo, mintCd) の企画を mudtKIKAMF へ。intKensu は最終添字 (件数-1、無しは -1)
         Public Function fncKIKAMF_Select(ByRef intKensu As Integer) As Boolean
-            Const strSql As String = "SELECT KAISYA, TENPO, CD, NVL(NM,' ') AS NM, NVL(STRDATE,0) AS STRDATE, NVL(ENDDATE,0) AS ENDDATE FROM KIKAMF WHERE KAISYA = :KAISYA AND TENPO = :TENPO AND CD = :CD ORDER BY STRDATE"
+            Const strSql As String = "SELECT NVL(NM,' ') AS NM, NVL(STRDATE,0) AS STRDATE, NVL(ENDDATE,0) AS ENDDATE FROM KIKAMF WHERE KAISYA = :KAISYA AND TENPO = :TENPO AND CD = :CD ORDER BY STRDATE"
             Dim lst As New List(Of Data)
             intKensu = -1
             Try
@@ -48,9 +45,6 @@ Namespace Global.clsKIKAMF
                 Using odr As OracleDataReader = cmd.ExecuteReader()
                     While odr.Read()
                         Dim d As New Data
-                        d.mintKAISYA = CInt(odr("KAISYA"))
-                        d.mintTENPO = CInt(odr("TENPO"))
-                        d.mintCD = CInt(odr("CD"))
                         d.mstrNM = CStr(odr("NM"))
                         d.mintSTRDATE = CInt(odr("STRDATE"))
                         d.mintENDDATE = CInt(odr("ENDDATE"))

@@ -28,11 +28,7 @@ Namespace Global.clsURTZ
             Public intUTIME As Integer      '時刻
             Public intDKUBN As Integer      '明細区分
             Public DecDATA1 As Decimal      '旧ポイント
-            Public DecDATA2 As Decimal
-            Public DecDATA3 As Decimal
-            Public DecDATA4 As Decimal
             Public DecDATA5 As Decimal      '新ポイント
-            Public DecDATA6 As Decimal
             Public DecDATA7 As Decimal      '差
         End Structure
 
@@ -72,9 +68,9 @@ Namespace Global.clsURTZ
         ''' <summary>mudtKey と mudtT(intIdx) の URTZ 追加 SQL を作って書込み待ちにする。</summary>
         Public Sub subMakeSQL_Insert_T(intIdx As Integer)
             Dim cmd As OracleCommand = fnc命令("INSERT INTO URTZ (KAISYA, S_DATE, TENPO, REGNO, DENP, GYO, KUBN, DKUBN, DDATE, KYAKU, CCD, KYKSO, UTIME," &
-                " DATA1, DATA2, DATA3, DATA4, DATA5, DATA6, DATA7, TANTO, MONITERSEQ, KOSDATE, KOSTIME, TNMTNO, PGMID)" &
+                " DATA1, DATA5, DATA7, TANTO, MONITERSEQ, KOSDATE, KOSTIME, TNMTNO, PGMID)" &
                 " VALUES (:KAISYA, :S_DATE, :TENPO, :REGNO, :DENP, :GYO, :KUBN, :DKUBN, :DDATE, :KYAKU, :CCD, :KYKSO, :UTIME," &
-                " :DATA1, :DATA2, :DATA3, :DATA4, :DATA5, :DATA6, :DATA7, :TANTO, :MONITERSEQ, :KOSDATE, :KOSTIME, :TNMTNO, :PGMID)")
+                " :DATA1, :DATA5, :DATA7, :TANTO, :MONITERSEQ, :KOSDATE, :KOSTIME, :TNMTNO, :PGMID)")
             sub伝票キー(cmd)
             subP(cmd, "DDATE", mudtKey.intDDATE)
             subP(cmd, "GYO", intIdx)
@@ -83,11 +79,7 @@ Namespace Global.clsURTZ
                 subP(cmd, "KYKSO", .intKYKSO)
                 subP(cmd, "UTIME", .intUTIME)
                 subP(cmd, "DATA1", .DecDATA1)
-                subP(cmd, "DATA2", .DecDATA2)
-                subP(cmd, "DATA3", .DecDATA3)
-                subP(cmd, "DATA4", .DecDATA4)
                 subP(cmd, "DATA5", .DecDATA5)
-                subP(cmd, "DATA6", .DecDATA6)
                 subP(cmd, "DATA7", .DecDATA7)
             End With
             subP(cmd, "TANTO", mlngTANTO)
@@ -105,6 +97,7 @@ Namespace Global.clsURTZ
                 Return True
             Catch ex As Exception
                 If mobjcommDB IsNot Nothing Then mobjcommDB.psbログ出力ERR(mstrPGMID, cmd.CommandText & " : " & ex.Message, Nothing)
+                mtrnOracle.Rollback()
                 Return False
             Finally
                 mlstCmd.Clear()

@@ -7,7 +7,6 @@ Namespace Global.clsZIPMF
 
         ' 郵便番号 1行分 (mintCD は 7桁の数値 1234567)
         Public Structure Data
-            Public mintKAISYA As Integer
             Public mintCD As Integer
             Public mstrNM1 As String
             Public mstrNM2 As String

@@ -22,8 +22,6 @@ Namespace Global.cls共通
 
             Dim lbl As New Label With {.Text = "パスワード:", .AutoSize = True}
             lbl.SetBounds(12, 18, 90, 20)
-            txtPassWord.Name = "txtPassWord"
-            btnOK.Name = "btnOK"
             txtPassWord.SetBounds(110, 14, 170, 24)
             txtPassWord.PasswordChar = "*"c
             txtPassWord.MaxLength = 9

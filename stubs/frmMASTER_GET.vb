@@ -3,10 +3,6 @@ Imports Oracle.DataAccess.Client
 
 Namespace Global.frmMASTER_GET
 
-    ' Frm____.vb は "Imports frmMASTER_GET.frmMASTER_GET" と書くので型だけ置く
-    Public Class frmMASTER_GET
-    End Class
-
     Public Class mfrmMASTER_GET
         Inherits Form
 
@@ -45,9 +41,6 @@ Namespace Global.frmMASTER_GET
             Me.ShowInTaskbar = False
             Me.ClientSize = New Size(520, 400)
 
-            dgvList.Name = "dgvList"
-            btnOK.Name = "btnOK"
-            btnCancel.Name = "btnCancel"
             With dgvList
                 .Dock = DockStyle.Fill
                 .ReadOnly = True
