@@ -8,9 +8,8 @@ Public Class FieldEntryTests
             Dim txtName As TextBox = Ctl(Of TextBox)(frm.TabPageMain1, "txt顧客名")
             txtName.Focus()
             ' the characters an IME hands over on commit (WM_CHAR), one by one
-            Dim mi As Reflection.MethodInfo = GetType(TextBox).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             For Each c As Char In "やまだ"
-                mi.Invoke(txtName, New Object() {Message.Create(txtName.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero)})
+                Deliver(txtName, Message.Create(txtName.Handle, &H102, New IntPtr(AscW(c)), IntPtr.Zero))
             Next
             Pump()
             Assert.Equal("やまだ", txtName.Text)

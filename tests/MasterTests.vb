@@ -37,7 +37,7 @@ Public Class MasterTests
                         Dim rct As Drawing.Rectangle = dgv.GetCellDisplayRectangle(r.Cells("SEL").ColumnIndex, r.Index, False)
                         Dim lParam As New IntPtr((rct.Y + rct.Height \ 2) << 16 Or (rct.X + rct.Width \ 2))
                         For Each intMsg As Integer In {&H201, &H202}
-                            mWndProc.Invoke(dgv, New Object() {Message.Create(dgv.Handle, intMsg, New IntPtr(If(intMsg = &H201, 1, 0)), lParam)})
+                            Deliver(dgv, Message.Create(dgv.Handle, intMsg, New IntPtr(If(intMsg = &H201, 1, 0)), lParam))
                         Next
                     End If
                 Next
@@ -46,9 +46,6 @@ Public Class MasterTests
                 frm.DialogResult = DialogResult.Cancel
             End If
         End Sub
-
-        Private Shared ReadOnly mWndProc As Reflection.MethodInfo =
-            GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
     End Class
 
     Private Function Box(ByVal page As Control, ByVal strName As String) As Control

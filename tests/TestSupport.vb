@@ -100,11 +100,15 @@ Friend Module TestSupport
     ''' then the box; what it opens is answered.</summary>
     Public Sub PressKey(ByVal box As Control, ByVal key As Keys, Optional ByVal handler As Action(Of Form) = Nothing)
         box.Focus()
-        Dim mi As MethodInfo = GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance)
         Answering(Sub()
                       Dim msg As Message = Message.Create(box.Handle, &H100, New IntPtr(key), IntPtr.Zero)
-                      If Not box.PreProcessMessage(msg) Then mi.Invoke(box, New Object() {msg})
+                      If Not box.PreProcessMessage(msg) Then Deliver(box, msg)
                   End Sub, , handler)
+    End Sub
+
+    ''' <summary>Hands a window message to a control, as its window does.</summary>
+    Public Sub Deliver(ByVal ctl As Control, ByVal msg As Message)
+        GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ctl, New Object() {msg})
     End Sub
 
     ''' <summary>Types a value into a box and presses Return.</summary>
