@@ -297,7 +297,7 @@ Public Class Frm顧客検索
         ' A customer number overrides every other field. Postcode, name, address, phone, mobile
         ' and store are all ignored when it is filled.
         If Me.txt顧客番号.Text <> Nothing Then
-            strSql = strSql & "  AND CCD = " & CLng(Me.txt顧客番号.Text)
+            strSql = strSql & "  AND CCD = " & CLng(Val(Me.txt顧客番号.Text))
             blnSearch = True
         Else
             '各条件クリア後検索
@@ -341,9 +341,9 @@ Public Class Frm顧客検索
             If Me.txt店舗.Text <> Nothing Then
                 ' Store 99999 adds no TENPO filter and does not count as a condition. A search
                 ' with only the default store set is therefore rejected as having no conditions.
-                If CInt(Me.txt店舗.Text) = ALL_TENPO_SEARCH Then
+                If CInt(Val(Me.txt店舗.Text)) = ALL_TENPO_SEARCH Then
                 Else
-                    strSql = strSql & "  AND TENPO = " & CInt(Me.txt店舗.Text)
+                    strSql = strSql & "  AND TENPO = " & CInt(Val(Me.txt店舗.Text))
                     blnSearch = True
                 End If
             End If
@@ -414,8 +414,8 @@ Public Class Frm顧客検索
     End Sub
 
     ''' <summary>
-    ''' Runs the SQL on the shared Oracle connection. On any exception it logs the SQL and returns
-    ''' an empty table, never Nothing, so a failed query reaches the caller as zero rows.
+    ''' Runs the SQL on the shared Oracle connection. On any exception it logs the SQL and the error
+    ''' and returns Nothing, which the caller reports as a failed extraction.
     ''' </summary>
     Public Function GetDataTableBySql(ByVal strSql As String) As DataTable
         Dim cmdExec As New Oracle.DataAccess.Client.OracleCommand
@@ -430,7 +430,8 @@ Public Class Frm顧客検索
             dt = New DataTable()
             dt.Load(dr, LoadOption.OverwriteChanges)
         Catch ex As Exception
-            Me.mobjCommDb.psbログ出力ERR(gstrPGMID, strSql, Nothing)
+            Me.mobjCommDb.psbログ出力ERR(gstrPGMID, strSql, ex)
+            dt = Nothing
         End Try
         Return dt
     End Function
@@ -464,6 +465,7 @@ Public Class Frm顧客検索
     Private Sub Frm顧客検索_FormClosed(sender As System.Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' The helpers created in the constructor are released when the dialog closes.
         mobjZIPMF = Nothing
+        mFrmMs_Get.Dispose()
         mFrmMs_Get = Nothing
     End Sub
 End Class

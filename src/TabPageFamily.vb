@@ -1,4 +1,4 @@
-''' <summary>
+﻿''' <summary>
 ''' Tab page holding up to eight family rows of one customer. SetFormDefineXml must run before
 ''' subSetDefault, the Home key or the Enter handler rely on the field Tags. Assigning udtKMF loads
 ''' a customer, and CommitKmfSub saves all rows.
@@ -387,9 +387,9 @@ Public Class TabPageFamily
     Public Sub SetFormDefineXml(ByVal itemlist As System.Collections.Generic.List(Of FormDefineXml.項目))
 
         Dim item As FormDefineXml.項目
+        ExistEnabledControl = False
         For Each item In itemlist
 
-            ExistEnabledControl = False
             ' Either level is enough: an entry counts when its mintLevel reaches the terminal
             ' level or the staff level.
             If item.mintLevel >= gintIni端末Level Or item.mintLevel >= gintIni担当Level Then

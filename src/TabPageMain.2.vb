@@ -137,6 +137,7 @@ Partial Public Class TabPageMain
             .PlngTANTO = txt担当者.Text
 
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
 

@@ -137,14 +137,17 @@ Partial Public Class TabPageMain
             Me.chk買上履歴集計.Checked = True
         End If
 
-        item = CType(Me.txt生年月日.Tag, FormDefineXml.項目)
+        item = CType(Me.chkメール送付.Tag, FormDefineXml.項目)
         If Val(item.mstrNewSet) = 0 Then
             Me.chkメール送付.Checked = False
         Else
             Me.chkメール送付.Checked = True
         End If
 
+        ' 顧客区分 and 売上値引率 may be missing from the definition; then their default is 0.
+        item = If(TryCast(Me.txtKFLG.Tag, FormDefineXml.項目), New FormDefineXml.項目)
         Me.txtKFLG.Text = Format(CDec(Val(item.mstrNewSet)), "#0")
+        item = If(TryCast(Me.txtNBRITU.Tag, FormDefineXml.項目), New FormDefineXml.項目)
         Me.txtNBRITU.Text = Format(CDec(Val(item.mstrNewSet)), "#0")
 
 
@@ -361,7 +364,7 @@ Partial Public Class TabPageMain
 
                     Case FormDefineXml.C_XmlDataMain.郵便番号
                         '郵便番号
-                        Me.txt郵便番号.Text = Format(.mlngOutCD, "000-000")
+                        Me.txt郵便番号.Text = Format(.mlngOutCD, "000-0000")
 
                         '*** 住所 列 （対象住所が未入力だった場合（ブランクだった場合））
                         If Me.txt住所１.Text.Trim = Nothing Then
@@ -391,6 +394,7 @@ Partial Public Class TabPageMain
                 End Select
 
             End If
+            .Dispose()
             objMST = Nothing
         End With
     End Sub

@@ -283,8 +283,8 @@ Partial Public Class TabPageMain
         End If
 
         Dim kid As Long
-        ' The text is converted implicitly, so non-numeric text throws an exception here.
-        kid = txt履歴コード.Text
+        ' Non-numeric text reads as 0, whose name is blank.
+        kid = Val(txt履歴コード.Text)
         lbl履歴名前.Text = fncGet顧客名(kid)
 
     End Sub

@@ -203,7 +203,7 @@ Public Class TabPageOthers
             End With
         Catch ex As Exception
             ' Errors are logged and swallowed; the caller gets the list as built so far.
-            gobjCommDB.psbログ出力ERR(gstrPGMID, sql, Nothing)
+            gobjCommDB.psbログ出力ERR(gstrPGMID, sql, ex)
         End Try
 
     End Function

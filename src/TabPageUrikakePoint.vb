@@ -304,7 +304,7 @@ Public Class TabPageUrikakePoint
                     ' Keep whichever is larger: the shown value or the record's value. When the
                     ' shown value is larger or equal, the box is left as it is.
                     Case 2
-                        If CInt(txt最終ﾎﾟｲﾝﾄ.Text) < .mintPOINT Then
+                        If Txt最終ﾎﾟｲﾝﾄText < .mintPOINT Then
                             'Dataが大きければData
                             txt最終ﾎﾟｲﾝﾄ.Text = Format(.mintPOINT, "###,##0")
                         Else
@@ -316,7 +316,7 @@ Public Class TabPageUrikakePoint
                     ' same customer therefore adds the points a second time.
                     Case 3
                         '累計
-                        txt最終ﾎﾟｲﾝﾄ.Text = Format(CInt(txt最終ﾎﾟｲﾝﾄ.Text) + .mintPOINT, "###,##0")
+                        txt最終ﾎﾟｲﾝﾄ.Text = Format(Txt最終ﾎﾟｲﾝﾄText + .mintPOINT, "###,##0")
 
                 End Select
 
@@ -433,6 +433,7 @@ Public Class TabPageUrikakePoint
                 End If
             End If
 
+            .Dispose()
             frmMaster = Nothing
         End With
 
@@ -789,7 +790,7 @@ Public Class TabPageUrikakePoint
                         If .mintLevel > 0 AndAlso (.mintLevel >= gintIni端末Level Or .mintLevel >= gintIni担当Level) Then
                             lbl最終ポイント更新日.Visible = True
                             txt最終ﾎﾟｲﾝﾄ更新日.Visible = True
-                            txt最終ﾎﾟｲﾝﾄ更新日.Visible = True
+                            lbl最終ポイント更新日.Top = .mintLine
                             lbl最終ポイント更新日.Text = .mstrName.Trim
                             txt最終ﾎﾟｲﾝﾄ更新日.Top = .mintLine
                             lbl最終ポイント更新日.Left = .mintPos1
@@ -874,6 +875,7 @@ Public Class TabPageUrikakePoint
                     With item
                         lbl親番号.Visible = False
                         txt親番号.Visible = False
+                        lbl親番号名.Visible = False
                         gobjKmf.mbln有効(15) = False
                         txt親番号.Enabled = False
                         txt親番号.Tag = item

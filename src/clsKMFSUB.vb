@@ -487,9 +487,9 @@ Public Class clsKMFSUB
 		mudtKMFSUB.mstrPGMID = gstrPGMID
 
 		' All rows for this main code are deleted before the inserts, so no existence check is
-		' needed; the result is ignored, and with an empty list the call just clears them and
-		' returns True.
-		Call DeleteKmfsubByMain()
+		' needed; a failed delete returns False, and with an empty list the call just clears
+		' them and returns True.
+		If Not DeleteKmfsubByMain() Then Return False
 
 		'指定されたすべてのサブコードでデータを作成する
 		For Each intSub As Integer In intSubList

@@ -34,6 +34,8 @@ Partial Class mFrmH1001AFT
     End Property
 
     Private Sub mFrmH1001AFT_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' An abandoned start read no settings to write back.
+        If gbln強制終了 Then Exit Sub
         ' The settings are written while gobjCommDB still exists; it is set to Nothing further
         ' down, so these lines must stay first. "#0" always yields at least one digit, for example
         ' 0 gives "0" and 123 gives "123".

@@ -31,10 +31,11 @@ Partial Public Class mFrmH1001AFT
 
             gobjCommDB.mstrPATH = gstrAPL_PATH
 
-            ' When common start-up fails, the rest of Load is skipped and the form stays open;
-            ' only the database-open failure below also sets gbln強制終了.
+            ' When common start-up or the database open fails, the rest of Load is skipped and
+            ' gbln強制終了 closes the form when it is shown.
             If gobjCommDB.pfc共通開始(Nothing) = False Then
                 MsgBox("プログラム開始できませんでした。強制終了いたします。")
+                gbln強制終了 = True
                 Exit Sub
             End If
 

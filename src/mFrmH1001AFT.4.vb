@@ -18,6 +18,10 @@ Partial Public Class mFrmH1001AFT
 #Region " フォームイベント "
 
     Private Sub FrmH1001AFT_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If gbln強制終了 Then
+            Me.Close()
+            Exit Sub
+        End If
         gstrVER = "Ver " & Me.ProductVersion
         'ヘッダー
         Me.CntHP.mcntHP_Init()

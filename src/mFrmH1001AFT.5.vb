@@ -190,6 +190,7 @@ Partial Public Class mFrmH1001AFT
 
                 Fkey(11) = False
                 Call subFkey_Function()
+                .Dispose()
             End With
 
         ElseIf e = 17 Then 'F17 設定 =================
@@ -570,6 +571,7 @@ Partial Public Class mFrmH1001AFT
         e.Graphics.FillRectangle(backBr, e.Bounds)
 
         e.Graphics.DrawString(txt, e.Font, forBr, rec, sf)
+        sf.Dispose()
     End Sub
 
 #End Region

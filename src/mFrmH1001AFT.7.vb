@@ -327,6 +327,8 @@ Partial Public Class mFrmH1001AFT
 
         If blnSaveFlg Then
             mtrnOracle.Commit()
+        Else
+            mtrnOracle.Rollback()
         End If
         objURTZ = Nothing
 

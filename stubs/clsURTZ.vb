@@ -5,8 +5,8 @@ Imports Oracle.DataAccess.Client
 Namespace Global.clsURTZ
 
     ''' <summary>
-    ''' 売上履歴(URTZ)・売上合計履歴(URTZ_GOKEI_RIREKI)の書込み。呼出し側の mtrnOracle の中で書き、コミットはしない。
-    ''' 失敗した時はそのトランザクションをロールバックして False を返す。
+    ''' 売上履歴(URTZ)・売上合計履歴(URTZ_GOKEI_RIREKI)の書込み。呼出し側の mtrnOracle の中で書き、コミットもロールバックもしない。
+    ''' 失敗した時は False を返す。
     ''' </summary>
     Public Class ClsURTZ
 
@@ -97,7 +97,6 @@ Namespace Global.clsURTZ
                 Return True
             Catch ex As Exception
                 If mobjcommDB IsNot Nothing Then mobjcommDB.psbログ出力ERR(mstrPGMID, cmd.CommandText & " : " & ex.Message, Nothing)
-                mtrnOracle.Rollback()
                 Return False
             Finally
                 mlstCmd.Clear()

@@ -48,6 +48,7 @@ Public Class CustomerTests
             Press(frm, 3)
             Press(frm, 6)
             EnterCode(frm, "2001")
+            Assert.True(Ctl(Of CheckBox)(frm.TabPageMain1, "chkメール送付").Checked)    ' its own default, not the birth date's
             Type(Ctl(Of TextBox)(frm.TabPageMain1, "txt顧客名"), "新規 三郎")
             Type(Ctl(Of TextBox)(frm.TabPageMain1, "txt電話番号"), "03-5555-6666")
             Ctl(Of TextBox)(frm.TabPageUrikakePoint1, "txt限度額").Text = "50000"
@@ -223,6 +224,23 @@ Public Class CustomerTests
             Assert.Equal({"顧客コード 9999 は登録されていません。"}, glstMessages)
             Assert.Equal("", Code(frm).Text)
             Assert.Equal(2L, Count("FROM KMF"))
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AFailedPointHistoryWriteIsRolledBack()
+        Dim frm As mFrmH1001AFT = OpenMainForm(Sub() Rows("DROP TABLE URTZ_GOKEI_RIREKI"))
+        Try
+            For Each intPoint As Integer In {150, 160}
+                Press(frm, 7)
+                EnterCode(frm, "1001")
+                frm.TabPageUrikakePoint1.Txt最終ﾎﾟｲﾝﾄText = intPoint
+                Press(frm, 12)
+                Assert.Equal(CLng(intPoint), Rows("SELECT POINT FROM KMF WHERE CCD = 1001").Rows(0)(0))
+                Assert.Equal(0L, Count("FROM URTZ"))
+            Next
         Finally
             frm.Close()
         End Try

@@ -173,8 +173,14 @@ Public Class DialogTests
                     CType(dlg, Frm顧客検索).CntFP.cntFkey_Down_Chk(11)
                     Ctl(Of TextBox)(dlg, "txt電話").Text = "099"
                     CType(dlg, Frm顧客検索).CntFP.cntFkey_Down_Chk(11)
+                    Ctl(Of TextBox)(dlg, "txt店舗").Text = "x"        ' not a number: matches no store
+                    Ctl(Of TextBox)(dlg, "txt電話").Text = ""
+                    CType(dlg, Frm顧客検索).CntFP.cntFkey_Down_Chk(11)
+                    Ctl(Of TextBox)(dlg, "txt顧客番号").Text = " "    ' not a number: matches no customer
+                    CType(dlg, Frm顧客検索).CntFP.cntFkey_Down_Chk(11)
                 End Sub))
-            Assert.Equal({"顧客抽出条件が入力されていません。", "該当のデータはありません。"}, glstMessages)
+            Assert.Equal({"顧客抽出条件が入力されていません。", "該当のデータはありません。", "該当のデータはありません。",
+                          "該当のデータはありません。"}, glstMessages)
         Finally
             frm.Close()
         End Try

@@ -20,6 +20,26 @@ Public Class FieldEntryTests
     End Sub
 
     <Fact>
+    Public Sub FamilyPageOpensWhenOnlyItsLastEntryIsAboveTheUsersLevel()
+        Dim frm As mFrmH1001AFT = OpenMainForm()
+        Try
+            gintIni端末Level = 1
+            gintIni担当Level = 1
+            Dim lst As List(Of FormDefineXml.項目) = New FormDefineXml(gobjCommDB).udtDataFamily
+            lst(lst.Count - 1).mintLevel = 0
+            frm.TabPageFamily1.SetFormDefineXml(lst)
+            Press(frm, 7)
+            EnterCode(frm, "1001")
+            frm.Tab顧客.SelectedTab = DirectCast(frm.TabPageFamily1.Parent, TabPage)
+            Answering(Sub() Ctl(Of Control)(frm.TabPageFamily1, "txt家族名1").Focus())
+            Assert.Empty(glstMessages)
+            Assert.Same(frm.TabPageFamily1.Parent, frm.Tab顧客.SelectedTab)
+        Finally
+            frm.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub RefusedValueStopsF12()
         Dim frm As mFrmH1001AFT = OpenMainForm()
         Try

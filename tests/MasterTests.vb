@@ -132,6 +132,13 @@ Public Class MasterTests
             frm.Tab顧客.SelectedTab = frm.TabPageUrikakePoint1.Parent
             Type(Box(frm.TabPageUrikakePoint1, "txt紹介者"), "1001")
             Assert.Equal("山田 一郎", Box(frm.TabPageUrikakePoint1, "lbl紹介者名").Text)
+            frm.Tab顧客.SelectedTab = frm.TabPageMain1.Parent
+            Dim txtRireki As Control = Box(main, "txt履歴コード")
+            txtRireki.Focus()
+            txtRireki.Text = "abc"
+            ' the user switches to another window: the box loses the focus without a check
+            Deliver(txtRireki, Message.Create(txtRireki.Handle, &H8, IntPtr.Zero, IntPtr.Zero))
+            Assert.Equal("", Box(main, "lbl履歴名前").Text)
         Finally
             frm.Close()
         End Try

@@ -13,4 +13,21 @@ Public Class StartTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AStartWithoutItsSettingsSaysSoAndCloses()
+        ' Load's own start, as no calling menu opened the database; the test host's folder holds no settings.
+        If gobjCommDB IsNot Nothing Then gobjCommDB.mcnnMate.Close()
+        gobjCommDB = New clsCommDB.mclsCommDB
+        mcnnMate = gobjCommDB.mcnnMate
+        Dim frm As New mFrmH1001AFT
+        Try
+            Answering(Sub() frm.Show())
+            Assert.Equal({"プログラム開始できませんでした。強制終了いたします。"}, glstMessages)
+            Assert.True(frm.IsDisposed)
+        Finally
+            gbln強制終了 = False
+            If Not frm.IsDisposed Then frm.Close()
+        End Try
+    End Sub
+
 End Class
