@@ -1,4 +1,4 @@
-﻿''' <summary>
+''' <summary>
 ''' Tab page holding up to eight family rows of one customer. SetFormDefineXml must run before
 ''' subSetDefault, the Home key or the Enter handler rely on the field Tags. Assigning udtKMF loads
 ''' a customer, and CommitKmfSub saves all rows.
