@@ -1,4 +1,4 @@
-' 顧客マスタメンテの共通定数 (mFrmH1001AFT.4.vb が Imports H1001AFT.mFrmH1001AFT_CntCreate で参照する)
+' 顧客マスタメンテの共通定数 (mFrmH1001AFT.FormEvents.vb が Imports H1001AFT.mFrmH1001AFT_CntCreate で参照する)
 Module mFrmH1001AFT_CntCreate
 
     ''' <summary>
