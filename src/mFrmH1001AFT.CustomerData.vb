@@ -19,9 +19,9 @@ Partial Public Class mFrmH1001AFT
         ' record. Mode 1 carries on as it is. Any other mode shows the message, clears the code
         ' and stays on the code field.
         Select Case mint処理区分
-            Case 0
-                mint処理区分 = 1
-            Case 1
+            Case フリー
+                mint処理区分 = 新規
+            Case 新規
             Case Else
                 gobjCommDB.FncGET_MSG(122, 86)
                 ' The message is split in two around the customer code, which is padded with a
@@ -374,7 +374,7 @@ Partial Public Class mFrmH1001AFT
             ' today's deletion date, 1 purges the rows, and 2 keeps the record active with
             ' deletion date 0.
             Select Case mint処理区分
-                Case 1
+                Case 新規
                     Select Case gintNew_Ikou
                         Case 0, 1
                             .mintDELDATE = gobjCommDB.mintSYSDATE   '2014/04/01
@@ -383,7 +383,7 @@ Partial Public Class mFrmH1001AFT
                             .mintDELDATE = 0    '2016/05/31
                             intDelDate = 0
                     End Select
-                Case 2
+                Case 変更
                     Select Case gintUpD_Ikou
                         Case 0, 1
                             .mintDELDATE = gobjCommDB.mintSYSDATE   '2011/04/01
@@ -405,7 +405,7 @@ Partial Public Class mFrmH1001AFT
             With gobjKmf
                 '        変更処理
                 Select Case mint処理区分
-                    Case 1
+                    Case 新規
                         Select Case gintNew_Ikou
                             Case 0, 2
                                 If .fnc顧客_変更() = False Then
@@ -426,7 +426,7 @@ Partial Public Class mFrmH1001AFT
                                     Return False
                                 End If
                         End Select
-                    Case 2
+                    Case 変更
                         Select Case gintUpD_Ikou
                             Case 0, 2
                                 If .fnc顧客_変更() = False Then

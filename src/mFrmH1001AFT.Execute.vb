@@ -24,16 +24,16 @@ Partial Public Class mFrmH1001AFT
         '確認メッセージ
         If gblnIni実行chk = True Then
             Select Case mint処理区分
-                Case 1 '登録
+                Case 新規 '登録
                     gobjCommDB.FncGET_MSG(11, 0)
                     str実行処理 = gobjCommDB.mstrMsg_1
-                Case 2 '変更
+                Case 変更 '変更
                     gobjCommDB.FncGET_MSG(12, 0)
                     str実行処理 = gobjCommDB.mstrMsg_1
-                Case 3 '削除
+                Case 削除 '削除
                     gobjCommDB.FncGET_MSG(13, 0)
                     str実行処理 = gobjCommDB.mstrMsg_1
-                Case 7 '消去
+                Case 消去 '消去
                     str実行処理 = "消去を実行しても良いですか"
             End Select
             vbAns = MessageBox.Show(str実行処理, "確認", MessageBoxButtons.YesNo)
@@ -43,7 +43,7 @@ Partial Public Class mFrmH1001AFT
         End If
         ' Purge always asks a second time, even when gblnIni実行chk is off, and No is the default
         ' button.
-        If mint処理区分 = 7 Then
+        If mint処理区分 = 消去 Then
             str実行処理 = "実行を行うとこの顧客は完全に消去され復元できません。" & vbCrLf
             str実行処理 = str実行処理 & "実行してもいいですか" & vbCrLf
             vbAns = MessageBox.Show(str実行処理, "確認", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
@@ -64,7 +64,7 @@ Partial Public Class mFrmH1001AFT
         ' to find the record.
         bln登録 = gobjKmf.fnc顧客_get2()
         '存在チェック
-        If mint処理区分 = 1 Then
+        If mint処理区分 = 新規 Then
             '登録の場合
             If bln登録 = True Then
                 gobjCommDB.FncGET_MSG(122, 85)
@@ -99,7 +99,7 @@ Partial Public Class mFrmH1001AFT
             Else
 
                 Select Case mint処理区分
-                    Case 2 '変更
+                    Case 変更 '変更
                         If gblnIkouKyaku = True Then
                             ' Same order as in registration: the box holds the migrated code
                             ' during fnc移行削除処理, and the change runs only if that succeeds.
@@ -113,10 +113,10 @@ Partial Public Class mFrmH1001AFT
                             fnc実行処理 = fnc変更処理()
                         End If
 
-                    Case 3 '削除
+                    Case 削除 '削除
                         fnc実行処理 = fnc削除処理()
 
-                    Case 7 '消去
+                    Case 消去 '消去
                         fnc実行処理 = Fnc消去処理()
                 End Select
             End If
@@ -124,16 +124,16 @@ Partial Public Class mFrmH1001AFT
         ' The function-key panel is restored by cntsubFP_Disp(5) on both success and failure.
         If fnc実行処理 = True Then
             Select Case mint処理区分
-                Case 1 '登録処理
+                Case 新規 '登録処理
                     gobjCommDB.FncGET_MSG(122, 81)
                     CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " : " & Format(gobjKmf.mudtKMF(0).mlngCCD, "#0") & gobjCommDB.mstrMsg_2
-                Case 2 '変更処理
+                Case 変更 '変更処理
                     gobjCommDB.FncGET_MSG(122, 82)
                     CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " : " & Format(gobjKmf.mudtKMF(0).mlngCCD, "#0") & gobjCommDB.mstrMsg_2
-                Case 3 '削除処理
+                Case 削除 '削除処理
                     gobjCommDB.FncGET_MSG(122, 83)
                     CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " : " & Format(gobjKmf.mudtKMF(0).mlngCCD, "#0") & gobjCommDB.mstrMsg_2
-                Case 7 '消去
+                Case 消去 '消去
                     ' Purge reuses the delete message and replaces its trailing part.
                     gobjCommDB.FncGET_MSG(122, 83)
                     CntFP.mcntFPstrMsg = gobjCommDB.mstrMsg_1 & " : " & Format(gobjKmf.mudtKMF(0).mlngCCD, "#0") & "消去しました。"
@@ -184,7 +184,7 @@ Partial Public Class mFrmH1001AFT
         Fkey(17) = True  '終了
 
         ' mint処理区分 still holds the previous mode here, because it is updated further down.
-        If gintNewKokyakuCD = 1 And mint処理区分 = 1 Then '顧客自動採番
+        If gintNewKokyakuCD = 1 And mint処理区分 = 新規 Then '顧客自動採番
             Fkey(2) = True  'データセット
         Else
             Fkey(2) = False  'データセット
@@ -202,8 +202,8 @@ Partial Public Class mFrmH1001AFT
             mint処理区分 = gintIniメンテMode
         End If
         ' Purge mode does not survive a screen reset. It falls back to delete.
-        If mint処理区分 = 7 Then
-            mint処理区分 = 3
+        If mint処理区分 = 消去 Then
+            mint処理区分 = 削除
         End If
         Tab顧客.Enabled = False
         Tab顧客.SelectedIndex = 0
@@ -235,7 +235,7 @@ Partial Public Class mFrmH1001AFT
             ' still True at the end.
             mtrnOracle = mcnnMate.BeginTransaction   'トランザクション
             .mtrnOracle = mtrnOracle
-            If mint処理区分 = 1 Or mint処理区分 = 2 Then
+            If mint処理区分 = 新規 Or mint処理区分 = 変更 Then
                 If gintIkou_Urtz <> 0 Then
                     If lngOldCCD = 0 Then
                         '移行顧客から新ＣＣＤに変更したでない時は以下のロジックを通らない

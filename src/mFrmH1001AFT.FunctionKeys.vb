@@ -44,16 +44,16 @@ Partial Public Class mFrmH1001AFT
             Call subHome_Key_Down(0)
 
         ElseIf e = 5 Then
-            mint処理区分 = 0
+            mint処理区分 = フリー
             Call sub処理区分画面設定()
         ElseIf e = 6 Then
-            mint処理区分 = 1
+            mint処理区分 = 新規
             Call sub処理区分画面設定()
         ElseIf e = 7 Then
-            mint処理区分 = 2
+            mint処理区分 = 変更
             Call sub処理区分画面設定()
         ElseIf e = 8 Then
-            mint処理区分 = 3
+            mint処理区分 = 削除
             Call sub処理区分画面設定()
 
         ElseIf e = 9 Then
@@ -91,7 +91,7 @@ Partial Public Class mFrmH1001AFT
                 If rtn = Windows.Forms.DialogResult.OK Then
                     ' In new mode the chosen customer is read in as the migration source. Points
                     ' can then be adjusted when the change type is 1 or 2.
-                    If mint処理区分 = 1 Then
+                    If mint処理区分 = 新規 Then
                         gblnIkouKyaku = True
                         glngIkouKyaku = .SelectedCcd
 
@@ -144,7 +144,7 @@ Partial Public Class mFrmH1001AFT
                                     objP = Nothing
                             End Select
                         End If
-                    ElseIf mint処理区分 = 2 And gintIkouSyori = 2 And gintMode = 1 Then
+                    ElseIf mint処理区分 = 変更 And gintIkouSyori = 2 And gintMode = 1 Then
 
                         Dim msg As String
                         Dim rtnMsg As DialogResult
@@ -249,7 +249,7 @@ Partial Public Class mFrmH1001AFT
             End Select
             Call CntFP.cntsubFP_Disp(1)
         ElseIf e = 20 Then '# F20 消去処理 ###################################################
-            mint処理区分 = 7
+            mint処理区分 = 消去
             Call sub処理区分画面設定()
 
         End If
@@ -284,7 +284,7 @@ Partial Public Class mFrmH1001AFT
         Me.txt削除日.ReadOnly = True
 
         Select Case mint処理区分
-            Case 0
+            Case フリー
                 Call fncChangeBackColor(gcolBフリー)
                 lbl処理区分.ForeColor = gcolFフリー
                 lbl処理区分.Text = gstrフリー処理
@@ -292,7 +292,7 @@ Partial Public Class mFrmH1001AFT
                 Me.CntFP.mcntFPstrB_NAME(11) = "顧客検索"
                 Fkey(11) = True
 
-            Case 1
+            Case 新規
                 Call fncChangeBackColor(gcolB新規)
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF新規
@@ -314,7 +314,7 @@ Partial Public Class mFrmH1001AFT
                 End If
 
 
-            Case 2
+            Case 変更
                 Call fncChangeBackColor(gcolB変更)
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF変更
@@ -332,7 +332,7 @@ Partial Public Class mFrmH1001AFT
                     End If
                 End If
 
-            Case 3
+            Case 削除
                 Call fncChangeBackColor(gcolB削除)
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF削除
@@ -345,7 +345,7 @@ Partial Public Class mFrmH1001AFT
                     Fkey(20) = True
                 End If
                 Fkey(22) = False
-            Case 7
+            Case 消去
                 Call fncChangeBackColor(Color.LightCoral)
                 lbl処理区分.Text = "[ 消去処理 ]"
                 lbl処理区分.ForeColor = Color.Red
@@ -662,7 +662,7 @@ Partial Public Class mFrmH1001AFT
         With gobj顧客JAN
 
             ' Erase mode turns off the label check digit validation.
-            If Me.mint処理区分 = 7 Then '消去の場合Chk無しとする
+            If Me.mint処理区分 = 消去 Then '消去の場合Chk無しとする
                 .mblnJAN_Check = False
             Else
                 .mblnJAN_Check = True
@@ -735,9 +735,9 @@ Partial Public Class mFrmH1001AFT
         lngOldCCD = txt顧客コード.Text
 
         Select Case mint処理区分
-            Case 0 '---- フリーの場合---------
-                mint処理区分 = 2 ' 顧客コード該当MODEへ-------変更　
-            Case 1 ' 入力中の場合
+            Case フリー '---- フリーの場合---------
+                mint処理区分 = 変更 ' 顧客コード該当MODEへ-------変更　
+            Case 新規 ' 入力中の場合
 
                 '新規の場合は該当顧客コードは入力できない
                 gobjCommDB.FncGET_MSG(122, 85)
@@ -747,11 +747,11 @@ Partial Public Class mFrmH1001AFT
                 txt顧客コード.Focus()
 
                 Exit Sub
-            Case 2 '------------------------------
+            Case 変更 '------------------------------
 
-            Case 3 '---削除の場合----
+            Case 削除 '---削除の場合----
 
-            Case 7 '---消去の場合----
+            Case 消去 '---消去の場合----
 
         End Select
 
@@ -798,7 +798,7 @@ Partial Public Class mFrmH1001AFT
         ' gintMode = 1 marks a loaded record. It is one of the conditions for the F11 overwrite
         ' branch.
         gintMode = 1
-        If gintIkouSyori = 2 And mint処理区分 = 2 Then
+        If gintIkouSyori = 2 And mint処理区分 = 変更 Then
             CntFP.mcntFPstrB_NAME(11) = "移行顧客"
             Fkey(11) = True
         End If
