@@ -47,29 +47,29 @@ Partial Public Class mFrmH1001AFT
 
         sub処理区分画面設定()
         ' Fkeyセット
-        Fkey(1) = False
-        Fkey(3) = True
-        Fkey(5) = False
-        Fkey(6) = False
-        Fkey(7) = False
-        Fkey(8) = False
-        Fkey(9) = False
+        Fkey(F終了) = False
+        Fkey(F中止) = True
+        Fkey(Fフリー) = False
+        Fkey(F新規) = False
+        Fkey(F変更) = False
+        Fkey(F削除) = False
+        Fkey(F出力) = False
         ' F11 is relabelled and enabled only when gintIkouSyori is nonzero. Otherwise it keeps its
         ' current label and state.
         If gintIkouSyori <> 0 Then
-            Me.CntFP.mcntFPstrB_NAME(11) = "移行顧客"
-            Fkey(11) = True
+            Me.CntFP.mcntFPstrB_NAME(F検索) = "移行顧客"
+            Fkey(F検索) = True
         End If
-        Fkey(12) = True
-        Fkey(13) = False
-        Fkey(17) = False
-        Fkey(2) = False
+        Fkey(F実行) = True
+        Fkey(F担当) = False
+        Fkey(F設定) = False
+        Fkey(F採番) = False
         If gint顧客店舗DM = 1 Then
-            Fkey(23) = True
+            Fkey(F店舗ＤＭ) = True
         End If
         ' F22 is enabled only for point change types 1 and 2.
         If gintPoint_ChgType = 1 Or gintPoint_ChgType = 2 Then
-            Fkey(22) = True
+            Fkey(Fﾎﾟｲﾝﾄ換算) = True
         End If
         subFkey_Function()
         ' ガイダンス

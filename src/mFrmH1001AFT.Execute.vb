@@ -165,34 +165,34 @@ Partial Public Class mFrmH1001AFT
         TabPageFamily1.sub画面初期化()
         TabPageOthers1.sub画面初期化()
         'ファンクション処理書き換え
-        Fkey(1) = True   '新規登録モード（１F)
-        Fkey(3) = True   '確定
-        Fkey(5) = True   '戻る
-        Fkey(6) = True   'クリア
-        Fkey(7) = True   'クリア
-        Fkey(8) = True   'クリア
-        Fkey(9) = True   'クリア
-        CntFP.mcntFPstrB_NAME(11) = "移行顧客"
-        Fkey(11) = False  '履歴グリッド表示
+        Fkey(F終了) = True   '新規登録モード（１F)
+        Fkey(F中止) = True   '確定
+        Fkey(Fフリー) = True   '戻る
+        Fkey(F新規) = True   'クリア
+        Fkey(F変更) = True   'クリア
+        Fkey(F削除) = True   'クリア
+        Fkey(F出力) = True   'クリア
+        CntFP.mcntFPstrB_NAME(F検索) = "移行顧客"
+        Fkey(F検索) = False  '履歴グリッド表示
         ' Each reset clears any pending migrated-customer selection, so a later registration or
         ' change does not run the migration delete.
         glngIkouKyaku = 0
         gblnIkouKyaku = False
-        Fkey(12) = False  '取消
+        Fkey(F実行) = False  '取消
 
-        Fkey(13) = True  'スクロール
-        Fkey(17) = True  '終了
+        Fkey(F担当) = True  'スクロール
+        Fkey(F設定) = True  '終了
 
         ' mint処理区分 still holds the previous mode here, because it is updated further down.
         If gintNewKokyakuCD = 1 And mint処理区分 = 新規 Then '顧客自動採番
-            Fkey(2) = True  'データセット
+            Fkey(F採番) = True  'データセット
         Else
-            Fkey(2) = False  'データセット
+            Fkey(F採番) = False  'データセット
         End If
-        Fkey(15) = False
+        Fkey(F郵便) = False
 
 
-        Fkey(23) = False '削除モード
+        Fkey(F店舗ＤＭ) = False '削除モード
 
         'ファンクション処理書き換え。
         Call subFkey_Function()

@@ -423,7 +423,7 @@ Partial Public Class mFrmH1001AFT
                     AndAlso item.mXmlData = FormDefineXml.C_XmlData.顧客 Then
 
                     ' Home on the customer code is routed as slot 11, the customer search key.
-                    Call Me.CntFP_cntFkey_Down(11)
+                    Call Me.CntFP_cntFkey_Down(F検索)
 
                 ElseIf Not item Is Nothing _
                     AndAlso item.mintHome > 0 Then

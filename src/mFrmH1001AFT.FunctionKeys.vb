@@ -16,7 +16,7 @@ Partial Public Class mFrmH1001AFT
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
         ' フォーカス制御
         Select Case e
-            Case 1, 3
+            Case F終了, F中止
             Case Else
                 Me.CntHP.Focus()
         End Select
@@ -24,11 +24,11 @@ Partial Public Class mFrmH1001AFT
         Application.DoEvents()
 
         ' ファンクションキー処理
-        If e = 1 Then
+        If e = F終了 Then
             NnsTextBox.NnsTextBox.NnsExitCheckSh = False
             Me.Close()
 
-        ElseIf e = 3 Then '初期化
+        ElseIf e = F中止 Then '初期化
             ' The exit check is turned off while pending events drain, then turned back on before
             ' the screen is reset.
             NnsTextBox.NnsTextBox.NnsExitCheckSh = False
@@ -39,24 +39,24 @@ Partial Public Class mFrmH1001AFT
             txt顧客コード.Enabled = True
             txt顧客コード.Focus()
 
-        ElseIf e = 13 Then 'HOME 
+        ElseIf e = F担当 Then 'HOME 
 
             Call subHome_Key_Down(0)
 
-        ElseIf e = 5 Then
+        ElseIf e = Fフリー Then
             mint処理区分 = フリー
             Call sub処理区分画面設定()
-        ElseIf e = 6 Then
+        ElseIf e = F新規 Then
             mint処理区分 = 新規
             Call sub処理区分画面設定()
-        ElseIf e = 7 Then
+        ElseIf e = F変更 Then
             mint処理区分 = 変更
             Call sub処理区分画面設定()
-        ElseIf e = 8 Then
+        ElseIf e = F削除 Then
             mint処理区分 = 削除
             Call sub処理区分画面設定()
 
-        ElseIf e = 9 Then
+        ElseIf e = F出力 Then
 
             Dim objフォーム As New FrmKMF_Out.mFrmKMF_Out
             With objフォーム
@@ -76,7 +76,7 @@ Partial Public Class mFrmH1001AFT
                 Me.SelectNextControl(Me.txt顧客コード, True, True, True, True)
             End If
 
-        ElseIf e = 11 Then 'F11 顧客検索 ==========================
+        ElseIf e = F検索 Then 'F11 顧客検索 ==========================
 
             ' Clear the migration state before each search so a cancelled search leaves no stale
             ' customer code behind.
@@ -188,12 +188,12 @@ Partial Public Class mFrmH1001AFT
 
                 End If
 
-                Fkey(11) = False
+                Fkey(F検索) = False
                 Call subFkey_Function()
                 .Dispose()
             End With
 
-        ElseIf e = 17 Then 'F17 設定 =================
+        ElseIf e = F設定 Then 'F17 設定 =================
 
             Dim objフォーム As New FrmH1001AFT_設定
             With objフォーム
@@ -203,22 +203,22 @@ Partial Public Class mFrmH1001AFT
 
             Call CntFP.cntsubFP_Disp(1)
 
-        ElseIf e = 2 Then 'F2 顧客自動採番 ====================
+        ElseIf e = F採番 Then 'F2 顧客自動採番 ====================
 
             Call Sub顧客自動採番()
             Me.txt顧客コード.Focus()
 
-        ElseIf e = 15 Then 'F15 郵便番号新規 =============================
+        ElseIf e = F郵便 Then 'F15 郵便番号新規 =============================
             Call TabPageMain1.Sub郵便番号新規()
-            Fkey(15) = False
+            Fkey(F郵便) = False
             Call subFkey_Function()
 
-        ElseIf e = 23 Then  'F23 顧客店舗DMメンテナンス
+        ElseIf e = F店舗ＤＭ Then  'F23 顧客店舗DMメンテナンス
 
             Call TabPageMain1.Sub顧客店舗DMメンテナンス(txt顧客コード.Text)
             Call CntFP.cntsubFP_Disp(1)
 
-        ElseIf e = 22 Then 'F22 ポイント変更
+        ElseIf e = Fﾎﾟｲﾝﾄ換算 Then 'F22 ポイント変更
             Select Case gintPoint_ChgType
                 Case 1, 2
                     Dim objP As New FrmH1001AFT_POINT_Chg()
@@ -248,7 +248,7 @@ Partial Public Class mFrmH1001AFT
                     objP = Nothing
             End Select
             Call CntFP.cntsubFP_Disp(1)
-        ElseIf e = 20 Then '# F20 消去処理 ###################################################
+        ElseIf e = F消去 Then '# F20 消去処理 ###################################################
             mint処理区分 = 消去
             Call sub処理区分画面設定()
 
@@ -259,7 +259,7 @@ Partial Public Class mFrmH1001AFT
         If NnsTextBox.NnsTextBox.NnsErrValueSh = True Then Exit Sub
 
         ' 実行ファンクション =====================================================
-        If (e = 12) Then '処理
+        If (e = F実行) Then '処理
             ' Reset the screen only after a successful run, and reopen the code box for the next
             ' entry.
             If Me.fnc実行処理() Then
@@ -277,9 +277,9 @@ Partial Public Class mFrmH1001AFT
     ''' only what applies, so switching modes never carries keys over from the previous one.
     ''' </summary>
     Private Sub sub処理区分画面設定()
-        Fkey(2) = False '作成 F2
-        Fkey(20) = False '消去 F20
-        Fkey(22) = False 'ポイント F22
+        Fkey(F採番) = False '作成 F2
+        Fkey(F消去) = False '消去 F20
+        Fkey(Fﾎﾟｲﾝﾄ換算) = False 'ポイント F22
 
         Me.txt削除日.ReadOnly = True
 
@@ -289,8 +289,8 @@ Partial Public Class mFrmH1001AFT
                 lbl処理区分.ForeColor = gcolFフリー
                 lbl処理区分.Text = gstrフリー処理
 
-                Me.CntFP.mcntFPstrB_NAME(11) = "顧客検索"
-                Fkey(11) = True
+                Me.CntFP.mcntFPstrB_NAME(F検索) = "顧客検索"
+                Fkey(F検索) = True
 
             Case 新規
                 Call fncChangeBackColor(gcolB新規)
@@ -299,17 +299,17 @@ Partial Public Class mFrmH1001AFT
                 lbl処理区分.Text = gstr新規処理
 
                 If gintNewKokyakuCD = 1 Then
-                    Fkey(2) = True
+                    Fkey(F採番) = True
                 End If
 
-                Me.CntFP.mcntFPstrB_NAME(11) = "移行顧客"
-                Fkey(11) = False
+                Me.CntFP.mcntFPstrB_NAME(F検索) = "移行顧客"
+                Fkey(F検索) = False
 
                 ' In VB, a string compared with Nothing is compared with "", so this is true only
                 ' when the code box is not blank.
                 If Trim(txt顧客コード.Text) <> Nothing Then
                     If gintPoint_ChgType = 1 Or gintPoint_ChgType = 2 Then
-                        Fkey(22) = True
+                        Fkey(Fﾎﾟｲﾝﾄ換算) = True
                     End If
                 End If
 
@@ -323,12 +323,12 @@ Partial Public Class mFrmH1001AFT
                 ' The delete date is editable only in change mode.
                 Me.txt削除日.ReadOnly = False
 
-                Me.CntFP.mcntFPstrB_NAME(11) = "顧客検索"
-                Fkey(11) = True
+                Me.CntFP.mcntFPstrB_NAME(F検索) = "顧客検索"
+                Fkey(F検索) = True
 
                 If Trim(txt顧客コード.Text) <> Nothing Then
                     If gintPoint_ChgType = 1 Or gintPoint_ChgType = 2 Then
-                        Fkey(22) = True
+                        Fkey(Fﾎﾟｲﾝﾄ換算) = True
                     End If
                 End If
 
@@ -337,20 +337,20 @@ Partial Public Class mFrmH1001AFT
                 lbl処理区分.Text = gstr新規処理
                 lbl処理区分.ForeColor = gcolF削除
                 lbl処理区分.Text = gstr削除処理
-                Me.CntFP.mcntFPstrB_NAME(11) = "顧客検索"
-                Fkey(11) = True
+                Me.CntFP.mcntFPstrB_NAME(F検索) = "顧客検索"
+                Fkey(F検索) = True
                 ' F20 (erase) is offered only when erasing is enabled and no code has been entered
                 ' yet.
                 If gintKMF_ELASE = 1 AndAlso Trim(txt顧客コード.Text) = Nothing Then
-                    Fkey(20) = True
+                    Fkey(F消去) = True
                 End If
-                Fkey(22) = False
+                Fkey(Fﾎﾟｲﾝﾄ換算) = False
             Case 消去
                 Call fncChangeBackColor(Color.LightCoral)
                 lbl処理区分.Text = "[ 消去処理 ]"
                 lbl処理区分.ForeColor = Color.Red
-                Fkey(11) = False
-                Fkey(9) = True
+                Fkey(F検索) = False
+                Fkey(F出力) = True
 
         End Select
         Call subFkey_Function()
@@ -772,35 +772,35 @@ Partial Public Class mFrmH1001AFT
 
         ' These settings come after mode setup and override it for a loaded record. For example,
         ' F22 is offered here without checking the code box.
-        Fkey(1) = False
-        Fkey(3) = True
-        Fkey(5) = False
-        Fkey(6) = False
-        Fkey(7) = True
-        Fkey(8) = True
-        Fkey(9) = True
-        Fkey(11) = False
-        Fkey(12) = True
-        Fkey(13) = False
-        Fkey(17) = False
+        Fkey(F終了) = False
+        Fkey(F中止) = True
+        Fkey(Fフリー) = False
+        Fkey(F新規) = False
+        Fkey(F変更) = True
+        Fkey(F削除) = True
+        Fkey(F出力) = True
+        Fkey(F検索) = False
+        Fkey(F実行) = True
+        Fkey(F担当) = False
+        Fkey(F設定) = False
 
-        Fkey(2) = False
+        Fkey(F採番) = False
 
         If gint顧客店舗DM = 1 Then
-            Fkey(23) = True 'F23顧客店舗DMメンテ
+            Fkey(F店舗ＤＭ) = True 'F23顧客店舗DMメンテ
         End If
 
 
         If gintPoint_ChgType = 1 Or gintPoint_ChgType = 2 Then
-            Fkey(22) = True
+            Fkey(Fﾎﾟｲﾝﾄ換算) = True
         End If
 
         ' gintMode = 1 marks a loaded record. It is one of the conditions for the F11 overwrite
         ' branch.
         gintMode = 1
         If gintIkouSyori = 2 And mint処理区分 = 変更 Then
-            CntFP.mcntFPstrB_NAME(11) = "移行顧客"
-            Fkey(11) = True
+            CntFP.mcntFPstrB_NAME(F検索) = "移行顧客"
+            Fkey(F検索) = True
         End If
 
         Call subFkey_Function()
