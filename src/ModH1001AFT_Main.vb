@@ -224,7 +224,7 @@ Module ModH1001AFT_Main
 	Public Function Fncバイトカット(ByVal strDATA As String, ByVal intBYTE As Integer) As String
 
 		Dim rc As Integer
-		Dim temp轍名 As String = ""
+		Dim strRTN As String = ""
 		Dim enc As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
 
 		' VB string comparison treats Nothing and "" as equal, so both return "".
@@ -234,23 +234,23 @@ Module ModH1001AFT_Main
 
 			' Text that already fits is returned unchanged.
 			If rc <= intBYTE Then
-				temp轍名 = strDATA
+				strRTN = strDATA
 			Else
 				Dim i_buf() As Byte = enc.GetBytes(strDATA)
 				' A negative intBYTE makes GetString throw. Zero gives "".
-				temp轍名 = enc.GetString(i_buf, 0, intBYTE)
+				strRTN = enc.GetString(i_buf, 0, intBYTE)
 
 				' A cut inside a double-byte character leaves a lone lead byte, and this check
 				' takes a trailing "・" as that case. One byte less then ends the text before the
 				' split character.
-				If temp轍名.EndsWith("・") Then
+				If strRTN.EndsWith("・") Then
 					' 2バイト文字の後に切れ目があった場合
-					temp轍名 = enc.GetString(i_buf, 0, intBYTE - 1)
+					strRTN = enc.GetString(i_buf, 0, intBYTE - 1)
 				End If
 
 			End If
 		End If
-		Return temp轍名
+		Return strRTN
 
 	End Function
 

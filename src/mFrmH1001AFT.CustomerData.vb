@@ -14,7 +14,7 @@ Partial Public Class mFrmH1001AFT
     ''      日 付   Ver                内  容
     ''
     ''---------------------------------------------------------------------------------------
-    Private Sub sub顧客読込_NG(ByVal intCCd As Long)
+    Private Sub sub顧客読込_NG(ByVal lngCCd As Long)
         ' A failed lookup in mode 0 switches the screen to mode 1 and carries on with an empty
         ' record. Mode 1 carries on as it is. Any other mode shows the message, clears the code
         ' and stays on the code field.
@@ -26,7 +26,7 @@ Partial Public Class mFrmH1001AFT
                 gobjCommDB.FncGET_MSG(122, 86)
                 ' The message is split in two around the customer code, which is padded with a
                 ' space on each side.
-                MsgBox(gobjCommDB.mstrMsg_1 & Format(intCCd, " #0 ") & gobjCommDB.mstrMsg_2, , "注意")
+                MsgBox(gobjCommDB.mstrMsg_1 & Format(lngCCd, " #0 ") & gobjCommDB.mstrMsg_2, , "注意")
                 txt顧客コード.Text = vbNullString
                 txt顧客コード.Focus()
                 Exit Sub

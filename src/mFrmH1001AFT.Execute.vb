@@ -18,7 +18,7 @@ Partial Public Class mFrmH1001AFT
         Dim str実行処理 As String = ""
         Dim vbAns As DialogResult
         Dim bln登録 As Boolean
-        Dim intCCD As Long
+        Dim lngCCD As Long
 
         Call DebugLog("mint処理区分=" & CStr(mint処理区分))
         '確認メッセージ
@@ -77,10 +77,10 @@ Partial Public Class mFrmH1001AFT
                 ' The box holds glngIkouKyaku while fnc移行削除処理 runs. The entered code is put back
                 ' only when it returns True. On failure the box keeps the migrated code, no
                 ' registration runs and fnc実行処理 stays False.
-                intCCD = txt顧客コード.Text
+                lngCCD = txt顧客コード.Text
                 txt顧客コード.Text = Format(glngIkouKyaku, "0")
                 If fnc移行削除処理() Then
-                    txt顧客コード.Text = Format(intCCD, "0")
+                    txt顧客コード.Text = Format(lngCCD, "0")
                     fnc実行処理 = fnc新規登録処理()
                 End If
 
@@ -103,10 +103,10 @@ Partial Public Class mFrmH1001AFT
                         If gblnIkouKyaku = True Then
                             ' Same order as in registration: the box holds the migrated code
                             ' during fnc移行削除処理, and the change runs only if that succeeds.
-                            intCCD = txt顧客コード.Text
+                            lngCCD = txt顧客コード.Text
                             txt顧客コード.Text = Format(glngIkouKyaku, "0")
                             If fnc移行削除処理() Then
-                                txt顧客コード.Text = Format(intCCD, "0")
+                                txt顧客コード.Text = Format(lngCCD, "0")
                                 fnc実行処理 = fnc変更処理()
                             End If
                         Else
@@ -211,10 +211,10 @@ Partial Public Class mFrmH1001AFT
     End Sub
     Private Sub sub顧客ポイント履歴(ByVal intOld As Integer, ByVal intNew As Integer)
         Dim blnSaveFlg As Boolean
-        Dim mintMoniterSEQ As Integer
+        Dim intMoniterSEQ As Integer
         Dim intDENP As Integer
         Dim objURTZ As New clsURTZ.ClsURTZ
-        Dim mtrnOracle As Oracle.DataAccess.Client.OracleTransaction
+        Dim trnOracle As Oracle.DataAccess.Client.OracleTransaction
 
         blnSaveFlg = True
 
@@ -223,7 +223,7 @@ Partial Public Class mFrmH1001AFT
         intDENP = gobjCommDB.mintUritzSEQ_999
 
         gobjCommDB.pfcGetUritzSEQ_888()
-        mintMoniterSEQ = gobjCommDB.mintUritzSEQ_888
+        intMoniterSEQ = gobjCommDB.mintUritzSEQ_888
 
         With objURTZ
             .mintKaisya = gintIni会社    '2007/11/02
@@ -233,8 +233,8 @@ Partial Public Class mFrmH1001AFT
             .mobjKMF.mobjcommDB = gobjCommDB
             ' Everything below runs in this transaction. It is committed only if blnSaveFlg is
             ' still True at the end.
-            mtrnOracle = mcnnMate.BeginTransaction   'トランザクション
-            .mtrnOracle = mtrnOracle
+            trnOracle = mcnnMate.BeginTransaction   'トランザクション
+            .mtrnOracle = trnOracle
             If mint処理区分 = 新規 Or mint処理区分 = 変更 Then
                 If gintIkou_Urtz <> 0 Then
                     If lngOldCCD = 0 Then
@@ -267,7 +267,7 @@ Partial Public Class mFrmH1001AFT
                     .mintSysTime = Format(Now, "HHmmss")
 
                     '2007/10/09 売上合計履歴枝番処理の修正
-                    .mintMoniterSEQ = mintMoniterSEQ
+                    .mintMoniterSEQ = intMoniterSEQ
 
                     .mintM_udt_Max = 0
                     '2007/10/09 売上合計履歴枝番処理の修正
@@ -326,9 +326,9 @@ Partial Public Class mFrmH1001AFT
         End With
 
         If blnSaveFlg Then
-            mtrnOracle.Commit()
+            trnOracle.Commit()
         Else
-            mtrnOracle.Rollback()
+            trnOracle.Rollback()
         End If
         objURTZ = Nothing
 
@@ -345,16 +345,16 @@ Partial Public Class mFrmH1001AFT
     '2006/10
     '顧客を自動採番する
     Private Sub Sub顧客自動採番_Last()
-        Dim mlngCCD As Long
-        mlngCCD = 0
+        Dim lngCCD As Long
+        lngCCD = 0
 
         With gobjKmf
             .mintKaisya = gintIni会社    '2007/11/02
             If .FncKokyaku_Last_CD Then
                 ' The next code is the last code plus 1. For example, last 10234 gives 10235. If
                 ' no last code is returned, the box is left unchanged.
-                mlngCCD = .mlngCCd + 1
-                txt顧客コード.Text = Format(mlngCCD, "#0")
+                lngCCD = .mlngCCd + 1
+                txt顧客コード.Text = Format(lngCCD, "#0")
                 txt顧客コード.Focus()
                 CntHP.Focus()
 

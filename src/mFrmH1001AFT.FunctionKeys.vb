@@ -639,7 +639,7 @@ Partial Public Class mFrmH1001AFT
     Private Sub txt顧客コード_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt顧客コード.Validated
 
         Dim stp_FLG As Boolean
-        Dim i As Integer
+        Dim int処理店舗 As Integer
         Dim lngKyaku As Long
         Dim lngRenno As Long
         Dim strmas As String = ""
@@ -652,7 +652,7 @@ Partial Public Class mFrmH1001AFT
             Exit Sub
         End If
 
-        i = gintIni処理店舗
+        int処理店舗 = gintIni処理店舗
         ' Val reads leading digits only, for example "123abc" gives 123. The label check below
         ' validates the value.
         lngKyaku = Val(txt顧客コード.Text)
@@ -703,7 +703,7 @@ Partial Public Class mFrmH1001AFT
             'ポインタクリア
             .mudtKMF = New clsKMF.mclsKMF.Data(0) {}
             .mudtKMF(0).mintKAISYA = gintIni会社
-            .mudtKMF(0).mintTENPO = i
+            .mudtKMF(0).mintTENPO = int処理店舗
             .mudtKMF(0).mlngCCD = lngKyaku
             .mudtKMF(0).mlngCD = lngRenno
 
