@@ -20,7 +20,7 @@ Partial Public Class mFrmH1001AFT
         Dim bln登録 As Boolean
         Dim lngCCD As Long
 
-        Call DebugLog("mint処理区分=" & CStr(mint処理区分))
+        Call DebugLog("mint処理区分=" & mint処理区分)
         '確認メッセージ
         If gblnIni実行chk = True Then
             Select Case mint処理区分
@@ -57,7 +57,7 @@ Partial Public Class mFrmH1001AFT
             .mintKAISYA = gintIni会社
             .mintTENPO = gintIni処理店舗
             ' Val turns a non-numeric code into 0.
-            .mlngCCD = Val(CType(txt顧客コード, System.Windows.Forms.TextBox).Text)
+            .mlngCCD = Val(txt顧客コード.Text)
             .mlngCD = TabPageMain1.Txt履歴コードText
         End With
         ' Registration requires this lookup to find nothing. Change, delete and purge require it

@@ -219,7 +219,7 @@ Partial Public Class mFrmH1001AFT
         Dim ctlor As Control
         For Each ctlor In CntFP.Controls
             If ctlor.GetType Is GetType(System.Windows.Forms.Button) Then
-                DirectCast(ctlor, Button).CausesValidation = True
+                ctlor.CausesValidation = True
             End If
         Next
 
