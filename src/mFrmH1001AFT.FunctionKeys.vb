@@ -85,10 +85,7 @@ Partial Public Class mFrmH1001AFT
 
             Dim objKYAKUSrch As New Frm顧客検索(gobjCommDB)
             With objKYAKUSrch
-                Dim rtn As DialogResult
-                rtn = .ShowDialog()
-
-                If rtn = Windows.Forms.DialogResult.OK Then
+                If .ShowDialog() = Windows.Forms.DialogResult.OK Then
                     ' In new mode the chosen customer is read in as the migration source. Points
                     ' can then be adjusted when the change type is 1 or 2.
                     If mint処理区分 = 新規 Then
@@ -447,8 +444,7 @@ Partial Public Class mFrmH1001AFT
             ' The passed item is replaced by the focused control's Tag, so the dialog always
             ' describes the active field.
             item = Me.ActiveControl.Tag
-            Dim xmlType As FormDefineXml.C_XmlData = item.mXmlData
-            Select Case xmlType
+            Select Case item.mXmlData
                 Case FormDefineXml.C_XmlData.顧客
 
                     .mstrInCond1_Name = "顧客コード:"
@@ -466,8 +462,7 @@ Partial Public Class mFrmH1001AFT
             .ShowDialog()
             If .mblnOutFlag = True Then
 
-                Dim data As FormDefineXml.C_XmlData = item.mXmlData
-                Select Case data
+                Select Case item.mXmlData
                     Case FormDefineXml.C_XmlData.顧客
 
                         Me.txt顧客コード.Text = Format(.mlngOutCD, "#0")
