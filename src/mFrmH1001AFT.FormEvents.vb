@@ -247,7 +247,7 @@ Partial Public Class mFrmH1001AFT
         ' Tag is set even while the field is hidden, because KeyDown reads it as a 項目.
         txt顧客コード.Tag = mFormDefineXml.dt顧客
         If objItem.mintLevel > 0 Then
-            ' Mode 0 always hides the item. Otherwise it shows when its level reaches either the
+            ' Level 0 always hides the item. Otherwise it shows when its level reaches either the
             ' terminal level or the staff level. For example, with level 3, terminal level 5 and
             ' staff level 2, it shows because 3 >= 2.
             If objItem.mintLevel >= gintIni端末Level Or objItem.mintLevel >= gintIni担当Level Then
