@@ -278,10 +278,10 @@ Partial Public Class TabPageMain
             Application.DoEvents()
             If NnsTextBox.NnsTextBox.NnsErrValueSh = False Then
                 ' The last argument is False, so selection does not wrap. When there is no next
-                ' control, b is False and focus moves to nextTabPage instead. Up and Down wrap and
-                ' stay inside this page.
-                Dim b As Boolean = Me.SelectNextControl(Me.ActiveControl, True, True, True, False)
-                If b = False Then
+                ' control, blnSelected is False and focus moves to nextTabPage instead. Up and Down
+                ' wrap and stay inside this page.
+                Dim blnSelected As Boolean = Me.SelectNextControl(Me.ActiveControl, True, True, True, False)
+                If blnSelected = False Then
                     CType(Me.ParentForm, mFrmH1001AFT).SelectNextTabPage(Me.nextTabPage)
                 End If
             End If
