@@ -122,7 +122,7 @@ Partial Public Class TabPageMain
         Me.txt地区.Text = Format(CDec(Val(item.mstrNewSet)), "#0")
         ' Category 90 is the one HomeKeyDown passes as mintInMasterSub for the district lookup.
         ' Keep the two in step.
-        Me.lbl地区名.Text = fncGetSName(90, CInt(Val(item.mstrNewSet)))
+        Me.lbl地区名.Text = fncGetSName(C_Main_地区, CInt(Val(item.mstrNewSet)))
 
         item = CType(Me.txtランク.Tag, FormDefineXml.項目)
         Me.txtランク.Text = Format(CDec(Val(item.mstrNewSet)), "#0")
@@ -229,7 +229,7 @@ Partial Public Class TabPageMain
             If .mintCHIKU = 0 Then
                 Me.lbl地区名.Text = Nothing
             Else
-                Me.lbl地区名.Text = fncGetSName(90, .mintCHIKU)
+                Me.lbl地区名.Text = fncGetSName(C_Main_地区, .mintCHIKU)
             End If
             Me.txtランク.Text = Format(.mintRANK, "#0")
             Me.txtDM.Text = Format(.mintDMFLG, "0")
@@ -334,7 +334,7 @@ Partial Public Class TabPageMain
                     .mlngInCond1_From = 0
                     .mlngInCond1_To = 99999
                 Case FormDefineXml.C_XmlDataMain.地区
-                    .mintInMasterSub = 90
+                    .mintInMasterSub = C_Main_地区
                     .mstrInCond1_Name = "地区:"
                     .mlngInCond1_From = 0
                     .mlngInCond1_To = 99999

@@ -256,7 +256,7 @@ Partial Public Class TabPageMain
             lbl地区名.Text = vbNullString
 
         Else
-            strSNAME = fncGetSName(90, intKEY)
+            strSNAME = fncGetSName(C_Main_地区, intKEY)
 
             If strSNAME = vbNullString Then
                 lbl地区名.Text = "地区未登録"
