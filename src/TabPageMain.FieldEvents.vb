@@ -146,7 +146,7 @@ Partial Public Class TabPageMain
             Else
                 MsgBox("郵便番号は未登録です。", vbOKOnly, "エラー")
                 'フッダー呼び出し
-                DirectCast(ParentForm(), mFrmH1001AFT).FkeyRefresh(15, True)
+                DirectCast(ParentForm(), mFrmH1001AFT).FkeyRefresh(F郵便, True)
             End If
 
         End If
