@@ -111,7 +111,7 @@ Partial Public Class TabPageMain
         Dim strNewValue As String = Replace(txt郵便番号.Text, "-", "")
         ' Val reads the digits that remain after the hyphens are removed. For example, "123-4567"
         ' becomes 1234567. Any text that does not start with a digit gives 0.
-        intZipKey = Val(Replace(strNewValue, "-", ""))
+        intZipKey = Val(strNewValue)
 
         'nullの場合は処理を抜ける
         If strNewValue = "" Then
@@ -132,7 +132,7 @@ Partial Public Class TabPageMain
 
             'データが有れば取得する
             ReDim gobjZipmf.mudtZIPMF(0)
-            gobjZipmf.mudtZIPMF(0).mintCD = CInt(intZipKey)
+            gobjZipmf.mudtZIPMF(0).mintCD = intZipKey
 
             If (gobjZipmf.fnc郵便番号_get() = True) Then
                 '住所１
