@@ -282,10 +282,10 @@ Partial Public Class TabPageMain
             Exit Sub
         End If
 
-        Dim kid As Long
+        Dim lng履歴コード As Long
         ' Non-numeric text reads as 0, whose name is blank.
-        kid = Val(txt履歴コード.Text)
-        lbl履歴名前.Text = fncGet顧客名(kid)
+        lng履歴コード = Val(txt履歴コード.Text)
+        lbl履歴名前.Text = fncGet顧客名(lng履歴コード)
 
     End Sub
 
