@@ -383,18 +383,18 @@ Public Class TabPageOthers
 #End Region
 
     Private Sub txtメモ2_TextChanged(sender As Object, e As EventArgs) Handles txtメモ2.TextChanged
-        Dim s As String = txtメモ2.Text
+        Dim strText As String = txtメモ2.Text
         Dim maxByte As Integer = txtメモ2.NnsMaxByte
         Dim byteCount As Integer
 
         ' In VB an empty string also equals Nothing, so an empty memo exits here.
-        If s = Nothing Then Exit Sub
+        If strText = Nothing Then Exit Sub
         Dim sjis As System.Text.Encoding = System.Text.Encoding.GetEncoding("Shift_JIS")
-        byteCount = sjis.GetByteCount(s)
+        byteCount = sjis.GetByteCount(strText)
         If (byteCount > maxByte) Then
             Dim sjisByte As Byte()
             Dim kirisuteStr As String
-            sjisByte = sjis.GetBytes(s)
+            sjisByte = sjis.GetBytes(strText)
             ' A cut at maxByte can split a double-byte character. When the decoded text then ends
             ' in "・", one more byte is dropped. Example with maxByte 220: one half-width character
             ' plus 110 full-width ones is 221 bytes, so the cut at 220 splits the last character
