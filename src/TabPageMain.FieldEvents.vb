@@ -111,7 +111,7 @@ Partial Public Class TabPageMain
         Dim strNewValue As String = Replace(txt郵便番号.Text, "-", "")
         ' Val reads the digits that remain after the hyphens are removed. For example, "123-4567"
         ' becomes 1234567. Any text that does not start with a digit gives 0.
-        intZipKey = Val(Replace(strNewValue, "-", ""))
+        intZipKey = Val(strNewValue)
 
         'nullの場合は処理を抜ける
         If strNewValue = "" Then
@@ -132,7 +132,7 @@ Partial Public Class TabPageMain
 
             'データが有れば取得する
             ReDim gobjZipmf.mudtZIPMF(0)
-            gobjZipmf.mudtZIPMF(0).mintCD = CInt(intZipKey)
+            gobjZipmf.mudtZIPMF(0).mintCD = intZipKey
 
             If (gobjZipmf.fnc郵便番号_get() = True) Then
                 '住所１
@@ -146,7 +146,7 @@ Partial Public Class TabPageMain
             Else
                 MsgBox("郵便番号は未登録です。", vbOKOnly, "エラー")
                 'フッダー呼び出し
-                DirectCast(ParentForm(), mFrmH1001AFT).FkeyRefresh(15, True)
+                DirectCast(ParentForm(), mFrmH1001AFT).FkeyRefresh(F郵便, True)
             End If
 
         End If
@@ -256,7 +256,7 @@ Partial Public Class TabPageMain
             lbl地区名.Text = vbNullString
 
         Else
-            strSNAME = fncGetSName(90, intKEY)
+            strSNAME = fncGetSName(C_Main_地区, intKEY)
 
             If strSNAME = vbNullString Then
                 lbl地区名.Text = "地区未登録"
@@ -282,10 +282,10 @@ Partial Public Class TabPageMain
             Exit Sub
         End If
 
-        Dim kid As Long
+        Dim lng履歴コード As Long
         ' Non-numeric text reads as 0, whose name is blank.
-        kid = Val(txt履歴コード.Text)
-        lbl履歴名前.Text = fncGet顧客名(kid)
+        lng履歴コード = Val(txt履歴コード.Text)
+        lbl履歴名前.Text = fncGet顧客名(lng履歴コード)
 
     End Sub
 
