@@ -107,32 +107,32 @@ Public Class TabPageInfo
         Dim frees As List(Of Integer)
 
         '自由１データの登録
-        frees = FreeSelection.GetKmfSubData(91)
-        If Not objClass.CommitFreeData(lngCCD, 91, frees, deldate) Then CommitKmfSub = False
+        frees = FreeSelection.GetKmfSubData(C_Main_自由1)
+        If Not objClass.CommitFreeData(lngCCD, C_Main_自由1, frees, deldate) Then CommitKmfSub = False
 
         '自由２データの登録
-        frees = FreeSelection.GetKmfSubData(92)
-        If Not objClass.CommitFreeData(lngCCD, 92, frees, deldate) Then CommitKmfSub = False
+        frees = FreeSelection.GetKmfSubData(C_Main_自由2)
+        If Not objClass.CommitFreeData(lngCCD, C_Main_自由2, frees, deldate) Then CommitKmfSub = False
 
         '自由３データの登録()
-        frees = FreeSelection.GetKmfSubData(93)
-        If Not objClass.CommitFreeData(lngCCD, 93, frees, deldate) Then CommitKmfSub = False
+        frees = FreeSelection.GetKmfSubData(C_Main_自由3)
+        If Not objClass.CommitFreeData(lngCCD, C_Main_自由3, frees, deldate) Then CommitKmfSub = False
 
         '自由４データの登録()
-        frees = FreeSelection.GetKmfSubData(94)
-        If Not objClass.CommitFreeData(lngCCD, 94, frees, deldate) Then CommitKmfSub = False
+        frees = FreeSelection.GetKmfSubData(C_Main_自由4)
+        If Not objClass.CommitFreeData(lngCCD, C_Main_自由4, frees, deldate) Then CommitKmfSub = False
 
         '自由５データの登録()
-        frees = FreeSelection.GetKmfSubData(95)
-        If Not objClass.CommitFreeData(lngCCD, 95, frees, deldate) Then CommitKmfSub = False
+        frees = FreeSelection.GetKmfSubData(C_Main_自由5)
+        If Not objClass.CommitFreeData(lngCCD, C_Main_自由5, frees, deldate) Then CommitKmfSub = False
 
         '自由６データの登録()
-        frees = FreeSelection.GetKmfSubData(96)
-        If Not objClass.CommitFreeData(lngCCD, 96, frees, deldate) Then CommitKmfSub = False
+        frees = FreeSelection.GetKmfSubData(C_Main_自由6)
+        If Not objClass.CommitFreeData(lngCCD, C_Main_自由6, frees, deldate) Then CommitKmfSub = False
 
         '自由７データの登録()
-        frees = FreeSelection.GetKmfSubData(97)
-        If Not objClass.CommitFreeData(lngCCD, 97, frees, deldate) Then CommitKmfSub = False
+        frees = FreeSelection.GetKmfSubData(C_Main_自由7)
+        If Not objClass.CommitFreeData(lngCCD, C_Main_自由7, frees, deldate) Then CommitKmfSub = False
 
         If CommitKmfSub = True Then
             '処理が正常に行われていれば、コミット
@@ -169,7 +169,7 @@ Public Class TabPageInfo
         lbl自由名6.Text = Nothing
         lbl自由名7.Text = Nothing
         ' The choices of the customer shown before are dropped too, so a new one starts with none.
-        For intMain As Integer = 91 To 97
+        For intMain As Integer = C_Main_自由1 To C_Main_自由7
             FreeSelection.SetKmfSubData(intMain, New List(Of Integer))
         Next
 
@@ -233,32 +233,32 @@ Public Class TabPageInfo
         ' caption.
         Select Case objKomoku.mXmlDataInfo
             Case FormDefineXml.C_XmlDataInfo.自由1
-                intKmfSubKey = 91
+                intKmfSubKey = C_Main_自由1
                 lblFree = Me.lbl自由名1
                 ' The caption label's current text is passed to the dialog along with the key.
                 strData = Me.lbl自由1.Text
             Case FormDefineXml.C_XmlDataInfo.自由2
-                intKmfSubKey = 92
+                intKmfSubKey = C_Main_自由2
                 lblFree = Me.lbl自由名2
                 strData = Me.lbl自由2.Text
             Case FormDefineXml.C_XmlDataInfo.自由3
-                intKmfSubKey = 93
+                intKmfSubKey = C_Main_自由3
                 lblFree = Me.lbl自由名3
                 strData = Me.lbl自由3.Text
             Case FormDefineXml.C_XmlDataInfo.自由4
-                intKmfSubKey = 94
+                intKmfSubKey = C_Main_自由4
                 lblFree = Me.lbl自由名4
                 strData = Me.lbl自由4.Text
             Case FormDefineXml.C_XmlDataInfo.自由5
-                intKmfSubKey = 95
+                intKmfSubKey = C_Main_自由5
                 lblFree = Me.lbl自由名5
                 strData = Me.lbl自由5.Text
             Case FormDefineXml.C_XmlDataInfo.自由6
-                intKmfSubKey = 96
+                intKmfSubKey = C_Main_自由6
                 lblFree = Me.lbl自由名6
                 strData = Me.lbl自由6.Text
             Case FormDefineXml.C_XmlDataInfo.自由7
-                intKmfSubKey = 97
+                intKmfSubKey = C_Main_自由7
                 lblFree = Me.lbl自由名7
                 strData = Me.lbl自由7.Text
             Case Else
@@ -287,69 +287,66 @@ Public Class TabPageInfo
             Dim frees As List(Of Integer)
             '自由１データの取得
             '自由１データの表示
-            frees = objClass.GetFreeData(.mlngCCD, 91)
+            frees = objClass.GetFreeData(.mlngCCD, C_Main_自由1)
             ' SetKmfSubData receives the stored list for the key and returns the text shown in the
             ' name label.
-            Me.lbl自由名1.Text = FreeSelection.SetKmfSubData(91, frees)
+            Me.lbl自由名1.Text = FreeSelection.SetKmfSubData(C_Main_自由1, frees)
             Me.lbl自由名1.Tag = False
 
             '自由２データの取得
             '自由２データの表示
-            frees = objClass.GetFreeData(.mlngCCD, 92)
-            Me.lbl自由名2.Text = FreeSelection.SetKmfSubData(92, frees)
+            frees = objClass.GetFreeData(.mlngCCD, C_Main_自由2)
+            Me.lbl自由名2.Text = FreeSelection.SetKmfSubData(C_Main_自由2, frees)
             Me.lbl自由名2.Tag = False
 
             '自由３データの取得
             '自由３データの表示
-            frees = objClass.GetFreeData(.mlngCCD, 93)
-            Me.lbl自由名3.Text = FreeSelection.SetKmfSubData(93, frees)
+            frees = objClass.GetFreeData(.mlngCCD, C_Main_自由3)
+            Me.lbl自由名3.Text = FreeSelection.SetKmfSubData(C_Main_自由3, frees)
             Me.lbl自由名3.Tag = False
 
             '自由４データの取得
             '自由４データの表示
-            frees = objClass.GetFreeData(.mlngCCD, 94)
-            Me.lbl自由名4.Text = FreeSelection.SetKmfSubData(94, frees)
+            frees = objClass.GetFreeData(.mlngCCD, C_Main_自由4)
+            Me.lbl自由名4.Text = FreeSelection.SetKmfSubData(C_Main_自由4, frees)
             Me.lbl自由名4.Tag = False
 
             '自由５データの取得
             '自由５データの表示
-            frees = objClass.GetFreeData(.mlngCCD, 95)
-            Me.lbl自由名5.Text = FreeSelection.SetKmfSubData(95, frees)
+            frees = objClass.GetFreeData(.mlngCCD, C_Main_自由5)
+            Me.lbl自由名5.Text = FreeSelection.SetKmfSubData(C_Main_自由5, frees)
             Me.lbl自由名5.Tag = False
 
             '自由６データの取得
             '自由６データの表示
-            frees = objClass.GetFreeData(.mlngCCD, 96)
-            Me.lbl自由名6.Text = FreeSelection.SetKmfSubData(96, frees)
+            frees = objClass.GetFreeData(.mlngCCD, C_Main_自由6)
+            Me.lbl自由名6.Text = FreeSelection.SetKmfSubData(C_Main_自由6, frees)
             Me.lbl自由名6.Tag = False
 
             '自由７データの取得
             '自由７データの表示
-            frees = objClass.GetFreeData(.mlngCCD, 97)
-            Me.lbl自由名7.Text = FreeSelection.SetKmfSubData(97, frees)
+            frees = objClass.GetFreeData(.mlngCCD, C_Main_自由7)
+            Me.lbl自由名7.Text = FreeSelection.SetKmfSubData(C_Main_自由7, frees)
             Me.lbl自由名7.Tag = False
 
             ' Counts are shown through ToString with no formatting. The designer's sample text is
             ' always replaced here.
-            Me.lbl保有数1.Text = objClass.GetHoyuInfo(.mlngCCD, 1).ToString
-            Me.lbl保有数2.Text = objClass.GetHoyuInfo(.mlngCCD, 2).ToString
-            Me.lbl保有数3.Text = objClass.GetHoyuInfo(.mlngCCD, 3).ToString
-            Me.lbl保有数4.Text = objClass.GetHoyuInfo(.mlngCCD, 4).ToString
-            Me.lbl保有数5.Text = objClass.GetHoyuInfo(.mlngCCD, 5).ToString
-            Me.lbl保有数6.Text = objClass.GetHoyuInfo(.mlngCCD, 6).ToString
-            Me.lbl保有数7.Text = objClass.GetHoyuInfo(.mlngCCD, 7).ToString
-            Me.lbl保有数8.Text = objClass.GetHoyuInfo(.mlngCCD, 8).ToString
-            Me.lbl保有数9.Text = objClass.GetHoyuInfo(.mlngCCD, 9).ToString
-            Me.lbl保有数10.Text = objClass.GetHoyuInfo(.mlngCCD, 10).ToString
-            Me.lbl保有数11.Text = objClass.GetHoyuInfo(.mlngCCD, 11).ToString
-            Me.lbl保有数12.Text = objClass.GetHoyuInfo(.mlngCCD, 12).ToString
-            ' C_HOYU_MAX_BYTE is 13 and is passed as the slot number here, so this reads slot 13.
-            ' Changing the byte limit would move this read as well, and the caption read for 保有13
-            ' with it.
-            Me.lbl保有数13.Text = objClass.GetHoyuInfo(.mlngCCD, C_HOYU_MAX_BYTE).ToString
-            Me.lbl保有数14.Text = objClass.GetHoyuInfo(.mlngCCD, 14).ToString
-            Me.lbl保有数15.Text = objClass.GetHoyuInfo(.mlngCCD, 15).ToString
-            Me.lbl保有数16.Text = objClass.GetHoyuInfo(.mlngCCD, 16).ToString
+            Me.lbl保有数1.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有1).ToString
+            Me.lbl保有数2.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有2).ToString
+            Me.lbl保有数3.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有3).ToString
+            Me.lbl保有数4.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有4).ToString
+            Me.lbl保有数5.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有5).ToString
+            Me.lbl保有数6.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有6).ToString
+            Me.lbl保有数7.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有7).ToString
+            Me.lbl保有数8.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有8).ToString
+            Me.lbl保有数9.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有9).ToString
+            Me.lbl保有数10.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有10).ToString
+            Me.lbl保有数11.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有11).ToString
+            Me.lbl保有数12.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有12).ToString
+            Me.lbl保有数13.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有13).ToString
+            Me.lbl保有数14.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有14).ToString
+            Me.lbl保有数15.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有15).ToString
+            Me.lbl保有数16.Text = objClass.GetHoyuInfo(.mlngCCD, C_Sub_保有16).ToString
         End With
     End Sub
 
@@ -478,7 +475,7 @@ Public Class TabPageInfo
                             ' 91 as the data, with "*:" appended. Otherwise the caption is the
                             ' definition's name.
                             If gintUseSname4KyakuKubnFlag = 1 Then
-                                Me.lbl自由1.Text = String.Format("{0}*:", fncGetSName(91, 0).Trim)
+                                Me.lbl自由1.Text = String.Format("{0}*:", fncGetSName(C_Main_自由1, 0).Trim)
                             Else
                                 Me.lbl自由1.Text = objKomoku.mstrName.Trim
                             End If
@@ -514,7 +511,7 @@ Public Class TabPageInfo
                             Me.lbl自由名2.Visible = True
                             Me.btnFree2.Visible = True
                             If gintUseSname4KyakuKubnFlag = 1 Then
-                                Me.lbl自由2.Text = String.Format("{0}*:", fncGetSName(92, 0).Trim)
+                                Me.lbl自由2.Text = String.Format("{0}*:", fncGetSName(C_Main_自由2, 0).Trim)
                             Else
                                 Me.lbl自由2.Text = objKomoku.mstrName.Trim
                             End If
@@ -548,7 +545,7 @@ Public Class TabPageInfo
                             Me.btnFree3.Visible = True
                             Me.lbl自由名3.Visible = True
                             If gintUseSname4KyakuKubnFlag = 1 Then
-                                Me.lbl自由3.Text = String.Format("{0}*:", fncGetSName(93, 0).Trim)
+                                Me.lbl自由3.Text = String.Format("{0}*:", fncGetSName(C_Main_自由3, 0).Trim)
                             Else
                                 Me.lbl自由3.Text = objKomoku.mstrName.Trim
                             End If
@@ -583,7 +580,7 @@ Public Class TabPageInfo
                             Me.btnFree4.Visible = True
                             Me.lbl自由名4.Visible = True
                             If gintUseSname4KyakuKubnFlag = 1 Then
-                                Me.lbl自由4.Text = String.Format("{0}*:", fncGetSName(94, 0).Trim)
+                                Me.lbl自由4.Text = String.Format("{0}*:", fncGetSName(C_Main_自由4, 0).Trim)
                             Else
                                 Me.lbl自由4.Text = objKomoku.mstrName.Trim
                             End If
@@ -619,7 +616,7 @@ Public Class TabPageInfo
                             Me.btnFree5.Visible = True
                             Me.lbl自由名5.Visible = True
                             If gintUseSname4KyakuKubnFlag = 1 Then
-                                Me.lbl自由5.Text = String.Format("{0}*:", fncGetSName(95, 0).Trim)
+                                Me.lbl自由5.Text = String.Format("{0}*:", fncGetSName(C_Main_自由5, 0).Trim)
                             Else
                                 Me.lbl自由5.Text = objKomoku.mstrName.Trim
                             End If
@@ -656,7 +653,7 @@ Public Class TabPageInfo
                             Me.btnFree6.Visible = True
                             Me.lbl自由名6.Visible = True
                             If gintUseSname4KyakuKubnFlag = 1 Then
-                                Me.lbl自由6.Text = String.Format("{0}*:", fncGetSName(96, 0).Trim)
+                                Me.lbl自由6.Text = String.Format("{0}*:", fncGetSName(C_Main_自由6, 0).Trim)
                             Else
                                 Me.lbl自由6.Text = objKomoku.mstrName.Trim
                             End If
@@ -691,7 +688,7 @@ Public Class TabPageInfo
                             Me.btnFree7.Visible = True
                             Me.lbl自由名7.Visible = True
                             If gintUseSname4KyakuKubnFlag = 1 Then
-                                Me.lbl自由7.Text = String.Format("{0}*:", fncGetSName(97, 0).Trim)
+                                Me.lbl自由7.Text = String.Format("{0}*:", fncGetSName(C_Main_自由7, 0).Trim)
                             Else
                                 Me.lbl自由7.Text = objKomoku.mstrName.Trim
                             End If
@@ -728,7 +725,7 @@ Public Class TabPageInfo
                             ' Holding captions come from fncGetSName group 89 with the slot
                             ' number. The text passes through Fncバイトカット with C_HOYU_MAX_BYTE
                             ' before " :" is added.
-                            Me.lbl保有1.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 1).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有1.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有1).Trim, C_HOYU_MAX_BYTE))
 
                             ' The section header follows 保有1 only. It sits 30 above that row, so
                             ' row 206 puts it at 176. It also takes lbl顧客名's Left as it stands at
@@ -756,7 +753,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有2.Visible = True
                             Me.lbl保有数2.Visible = True
-                            Me.lbl保有2.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 2).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有2.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有2).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有2.Top = objKomoku.mintLine
                             Me.lbl保有数2.Top = objKomoku.mintLine
                             Me.lbl保有2.Left = objKomoku.mintPos1
@@ -777,7 +774,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有3.Visible = True
                             Me.lbl保有数3.Visible = True
-                            Me.lbl保有3.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 3).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有3.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有3).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有3.Top = objKomoku.mintLine
                             Me.lbl保有数3.Top = objKomoku.mintLine
                             Me.lbl保有3.Left = objKomoku.mintPos1
@@ -800,7 +797,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有4.Visible = True
                             Me.lbl保有数4.Visible = True
-                            Me.lbl保有4.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 4).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有4.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有4).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有4.Top = objKomoku.mintLine
                             Me.lbl保有数4.Top = objKomoku.mintLine
                             Me.lbl保有4.Left = objKomoku.mintPos1
@@ -821,7 +818,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有5.Visible = True
                             Me.lbl保有数5.Visible = True
-                            Me.lbl保有5.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 5).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有5.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有5).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有5.Top = objKomoku.mintLine
                             Me.lbl保有数5.Top = objKomoku.mintLine
                             Me.lbl保有5.Left = objKomoku.mintPos1
@@ -841,7 +838,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有6.Visible = True
                             Me.lbl保有数6.Visible = True
-                            Me.lbl保有6.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 6).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有6.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有6).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有6.Top = objKomoku.mintLine
                             Me.lbl保有数6.Top = objKomoku.mintLine
                             Me.lbl保有6.Left = objKomoku.mintPos1
@@ -862,7 +859,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有7.Visible = True
                             Me.lbl保有数7.Visible = True
-                            Me.lbl保有7.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 7).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有7.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有7).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有7.Top = objKomoku.mintLine
                             Me.lbl保有数7.Top = objKomoku.mintLine
                             Me.lbl保有7.Left = objKomoku.mintPos1
@@ -883,7 +880,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有8.Visible = True
                             Me.lbl保有数8.Visible = True
-                            Me.lbl保有8.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 8).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有8.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有8).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有8.Top = objKomoku.mintLine
                             Me.lbl保有数8.Top = objKomoku.mintLine
                             Me.lbl保有8.Left = objKomoku.mintPos1
@@ -903,7 +900,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有9.Visible = True
                             Me.lbl保有数9.Visible = True
-                            Me.lbl保有9.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 9).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有9.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有9).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有9.Top = objKomoku.mintLine
                             Me.lbl保有数9.Top = objKomoku.mintLine
                             Me.lbl保有9.Left = objKomoku.mintPos1
@@ -923,7 +920,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有10.Visible = True
                             Me.lbl保有数10.Visible = True
-                            Me.lbl保有10.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 10).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有10.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有10).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有10.Top = objKomoku.mintLine
                             Me.lbl保有数10.Top = objKomoku.mintLine
                             Me.lbl保有10.Left = objKomoku.mintPos1
@@ -943,7 +940,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有11.Visible = True
                             Me.lbl保有数11.Visible = True
-                            Me.lbl保有11.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 11).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有11.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有11).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有11.Top = objKomoku.mintLine
                             Me.lbl保有数11.Top = objKomoku.mintLine
                             Me.lbl保有11.Left = objKomoku.mintPos1
@@ -963,7 +960,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有12.Visible = True
                             Me.lbl保有数12.Visible = True
-                            Me.lbl保有12.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 12).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有12.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有12).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有12.Top = objKomoku.mintLine
                             Me.lbl保有数12.Top = objKomoku.mintLine
                             Me.lbl保有12.Left = objKomoku.mintPos1
@@ -984,7 +981,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有13.Visible = True
                             Me.lbl保有数13.Visible = True
-                            Me.lbl保有13.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, C_HOYU_MAX_BYTE).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有13.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有13).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有13.Top = objKomoku.mintLine
                             Me.lbl保有数13.Top = objKomoku.mintLine
                             Me.lbl保有13.Left = objKomoku.mintPos1
@@ -1004,7 +1001,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有14.Visible = True
                             Me.lbl保有数14.Visible = True
-                            Me.lbl保有14.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 14).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有14.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有14).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有14.Top = objKomoku.mintLine
                             Me.lbl保有数14.Top = objKomoku.mintLine
                             Me.lbl保有14.Left = objKomoku.mintPos1
@@ -1024,7 +1021,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有15.Visible = True
                             Me.lbl保有数15.Visible = True
-                            Me.lbl保有15.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 15).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有15.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有15).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有15.Top = objKomoku.mintLine
                             Me.lbl保有数15.Top = objKomoku.mintLine
                             Me.lbl保有15.Left = objKomoku.mintPos1
@@ -1044,7 +1041,7 @@ Public Class TabPageInfo
                         If objKomoku.mintLevel >= gintIni端末Level Or objKomoku.mintLevel >= gintIni担当Level Then
                             Me.lbl保有16.Visible = True
                             Me.lbl保有数16.Visible = True
-                            Me.lbl保有16.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(89, 16).Trim, C_HOYU_MAX_BYTE))
+                            Me.lbl保有16.Text = String.Format("{0} :", Fncバイトカット(fncGetSName(C_Main_保有, C_Sub_保有16).Trim, C_HOYU_MAX_BYTE))
                             Me.lbl保有16.Top = objKomoku.mintLine
                             Me.lbl保有数16.Top = objKomoku.mintLine
                             Me.lbl保有16.Left = objKomoku.mintPos1
