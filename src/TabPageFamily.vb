@@ -85,14 +85,14 @@ Public Class TabPageFamily
         ' Each row is written even when an earlier row has failed, because nothing here stops the
         ' sequence; rtn only records that at least one row returned False. Slot numbers 1 to 8
         ' must match the numbers SetDisplay reads with.
-        If Not CommitKmfSub(objKmfSub, lngCCD, 1, txt続柄1, txt家族名1, txt誕生日1, txt備考1, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 2, txt続柄2, txt家族名2, txt誕生日2, txt備考2, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 3, txt続柄3, txt家族名3, txt誕生日3, txt備考3, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 4, txt続柄4, txt家族名4, txt誕生日4, txt備考4, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 5, txt続柄5, txt家族名5, txt誕生日5, txt備考5, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 6, txt続柄6, txt家族名6, txt誕生日6, txt備考6, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 7, txt続柄7, txt家族名7, txt誕生日7, txt備考7, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 8, txt続柄8, txt家族名8, txt誕生日8, txt備考8, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報1, txt続柄1, txt家族名1, txt誕生日1, txt備考1, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報2, txt続柄2, txt家族名2, txt誕生日2, txt備考2, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報3, txt続柄3, txt家族名3, txt誕生日3, txt備考3, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報4, txt続柄4, txt家族名4, txt誕生日4, txt備考4, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報5, txt続柄5, txt家族名5, txt誕生日5, txt備考5, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報6, txt続柄6, txt家族名6, txt誕生日6, txt備考6, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報7, txt続柄7, txt家族名7, txt誕生日7, txt備考7, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報8, txt続柄8, txt家族名8, txt誕生日8, txt備考8, deldate) Then rtn = False
         ' The transaction is committed only when all eight rows succeeded. A single failure rolls
         ' back every row, so the family data is saved all or nothing.
         If rtn = True Then
@@ -248,7 +248,7 @@ Public Class TabPageFamily
         '/// 顧客名
         txt顧客名.Text = udt.mstrNM.Trim
         objKmfSub = New clsKMFSUB(ModH1001AFT_Main.gobjCommDB)
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 1)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報1)
         txt続柄1.Text = udtInfo.Zokugara
         txt家族名1.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -258,7 +258,7 @@ Public Class TabPageFamily
         End If
         txt備考1.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 2)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報2)
         txt続柄2.Text = udtInfo.Zokugara
         txt家族名2.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -268,7 +268,7 @@ Public Class TabPageFamily
         End If
         txt備考2.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 3)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報3)
         txt続柄3.Text = udtInfo.Zokugara
         txt家族名3.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -278,7 +278,7 @@ Public Class TabPageFamily
         End If
         txt備考3.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 4)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報4)
         txt続柄4.Text = udtInfo.Zokugara
         txt家族名4.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -288,7 +288,7 @@ Public Class TabPageFamily
         End If
         txt備考4.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 5)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報5)
         txt続柄5.Text = udtInfo.Zokugara
         txt家族名5.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -298,7 +298,7 @@ Public Class TabPageFamily
         End If
         txt備考5.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 6)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報6)
         txt続柄6.Text = udtInfo.Zokugara
         txt家族名6.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -308,7 +308,7 @@ Public Class TabPageFamily
         End If
         txt備考6.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 7)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報7)
         txt続柄7.Text = udtInfo.Zokugara
         txt家族名7.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -318,7 +318,7 @@ Public Class TabPageFamily
         End If
         txt備考7.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 8)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報8)
         txt続柄8.Text = udtInfo.Zokugara
         txt家族名8.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
