@@ -337,13 +337,13 @@ Public Class TabPageFamily
     ''' <remarks></remarks>
     Public Sub TabPage_KeyDown(ByVal e As System.Windows.Forms.KeyEventArgs)
         DebugLog("e.KeyCode=" & e.KeyCode.ToString)
-        If e.KeyCode = 38 Then '↑キー
+        If e.KeyCode = Keys.Up Then '↑キー
             ' Up and Down move backward and forward through tab-stop fields and wrap around at
             ' either end of the page.
             Me.SelectNextControl(Me.ActiveControl, False, True, True, True)
-        ElseIf e.KeyCode = 40 Then '↓キー
+        ElseIf e.KeyCode = Keys.Down Then '↓キー
             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
-        ElseIf e.KeyCode = 36 Then 'HOMEキー
+        ElseIf e.KeyCode = Keys.Home Then 'HOMEキー
             Dim itemdef As FormDefineXml.項目
             itemdef = Me.ActiveControl.Tag
             If itemdef IsNot Nothing Then
@@ -351,7 +351,7 @@ Public Class TabPageFamily
                     Call HomeKeyDown(itemdef)
                 End If
             End If
-        ElseIf e.KeyCode = 13 Or e.KeyCode = 9 Then 'ENTERキー or TABキー
+        ElseIf e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then 'ENTERキー or TABキー
             ' Processes pending window messages before the shared NnsErrValueSh flag is checked.
             ' While that flag is True, Enter and Tab leave focus where it is.
             Application.DoEvents()
@@ -364,9 +364,8 @@ Public Class TabPageFamily
                     CType(Me.ParentForm, mFrmH1001AFT).SelectNextTabPage(nextTabPage)
                 End If
             End If
-        ElseIf e.KeyCode = 32 Then
-            ' Key code 32 is the space bar. It toggles only a control whose exact type is
-            ' CheckBox.
+        ElseIf e.KeyCode = Keys.Space Then
+            ' The space bar toggles only a control whose exact type is CheckBox.
             If Me.ActiveControl.GetType() Is GetType(CheckBox) Then
                 CType(Me.ActiveControl, CheckBox).Checked = Not CType(Me.ActiveControl, CheckBox).Checked
             End If
@@ -1014,10 +1013,8 @@ Public Class TabPageFamily
     ''' control as KeyDown instead of being consumed by the form's own dialog-key navigation.
     ''' </summary>
     Private Sub MePreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs)
-        Dim ev As Keys
-        ev = e.KeyCode
-        Select Case ev
-            Case 37, 38, 39, 40, 9
+        Select Case e.KeyCode
+            Case Keys.Left, Keys.Up, Keys.Right, Keys.Down, Keys.Tab
                 e.IsInputKey = True
         End Select
     End Sub
