@@ -112,15 +112,13 @@ Public Class TabPageFamily
                                     ByVal txt続柄 As TextBox, ByVal txt家族名 As TextBox, _
                                     ByVal txt誕生日 As TextBox, ByVal txt備考 As TextBox, _
                                    ByVal deldate As Integer) As Boolean
-        Dim bln As Boolean = False
         ' Slashes are stripped from the birthday so it is stored as bare digits, e.g. "2001/04/05"
         ' becomes "20010405". SetDisplay formats it back with "0000/00/00". An empty box gives an
         ' empty string.
         Dim udtInfo As New clsKMFSUB.FamilyInfo( _
                                 txt続柄.Text.Trim, txt家族名.Text.Trim, _
                                 Replace(txt誕生日.Text.Trim, "/", ""), txt備考.Text.Trim)
-        bln = objKmfSub.CommitFamilyInfo(lngCCD, intSub, udtInfo, deldate)
-        Return bln
+        Return objKmfSub.CommitFamilyInfo(lngCCD, intSub, udtInfo, deldate)
     End Function
 
 #End Region
@@ -356,11 +354,11 @@ Public Class TabPageFamily
             ' While that flag is True, Enter and Tab leave focus where it is.
             Application.DoEvents()
             If NnsTextBox.NnsTextBox.NnsErrValueSh = False Then
-                Dim b As Boolean
+                Dim blnNext As Boolean
                 ' Unlike Up and Down, this does not wrap. At the last field SelectNextControl
                 ' returns False, and focus moves to nextTabPage instead.
-                b = Me.SelectNextControl(ActiveControl, True, True, True, False)
-                If b = False Then
+                blnNext = Me.SelectNextControl(ActiveControl, True, True, True, False)
+                If blnNext = False Then
                     CType(Me.ParentForm, mFrmH1001AFT).SelectNextTabPage(nextTabPage)
                 End If
             End If
