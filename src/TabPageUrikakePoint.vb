@@ -1063,8 +1063,7 @@ Public Class TabPageUrikakePoint
             Exit Sub
         End If
         ' An empty box returns early, so CLng only sees text that is present.
-        Dim lngTempCode As Long = CLng(txt売掛親コード.Text)
-        lbl売掛親名.Text = fncGet顧客名(lngTempCode)
+        lbl売掛親名.Text = fncGet顧客名(CLng(txt売掛親コード.Text))
     End Sub
 
     Private Sub MePreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs)
