@@ -660,15 +660,14 @@ Public Class FormDefineXml
             End Try
         Else
             Dim xml画面定義 = subXML_NoFile()
-            Dim objSR As StreamWriter = New StreamWriter(strXml画面定義_File, False, Shift_JIS)
-            serializer.Serialize(objSR, xml画面定義)
-            objSR.Close()
+            Dim objSW As StreamWriter = New StreamWriter(strXml画面定義_File, False, Shift_JIS)
+            serializer.Serialize(objSW, xml画面定義)
+            objSW.Close()
             subXml_to_項目Data(xml画面定義)
         End If
     End Sub
     Private Function subXML_NoFile() As XmlData
-        Dim typ As XmlData = New XmlData
-        Dim xml画面定義 As XmlData = typ
+        Dim xml画面定義 As XmlData = New XmlData
         With xml画面定義
             .Xml = "                             Name,leve,Tag,line,pos1,pos2,pos3,pos4,inde,tabs,Home,Set   ,Memo1,                                                              ,Meno2,"
             .Xml会社 = "                       会社 :,0009,001,0000,0000,0000,0000,0000,0000,0000,0000,      ,                                                                    ,     ,"
@@ -820,6 +819,6 @@ Public Class FormDefineXml
             End With
         End With
 
-        Return typ
+        Return xml画面定義
     End Function
 End Class
