@@ -85,14 +85,14 @@ Public Class TabPageFamily
         ' Each row is written even when an earlier row has failed, because nothing here stops the
         ' sequence; rtn only records that at least one row returned False. Slot numbers 1 to 8
         ' must match the numbers SetDisplay reads with.
-        If Not CommitKmfSub(objKmfSub, lngCCD, 1, txt続柄1, txt家族名1, txt誕生日1, txt備考1, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 2, txt続柄2, txt家族名2, txt誕生日2, txt備考2, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 3, txt続柄3, txt家族名3, txt誕生日3, txt備考3, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 4, txt続柄4, txt家族名4, txt誕生日4, txt備考4, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 5, txt続柄5, txt家族名5, txt誕生日5, txt備考5, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 6, txt続柄6, txt家族名6, txt誕生日6, txt備考6, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 7, txt続柄7, txt家族名7, txt誕生日7, txt備考7, deldate) Then rtn = False
-        If Not CommitKmfSub(objKmfSub, lngCCD, 8, txt続柄8, txt家族名8, txt誕生日8, txt備考8, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報1, txt続柄1, txt家族名1, txt誕生日1, txt備考1, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報2, txt続柄2, txt家族名2, txt誕生日2, txt備考2, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報3, txt続柄3, txt家族名3, txt誕生日3, txt備考3, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報4, txt続柄4, txt家族名4, txt誕生日4, txt備考4, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報5, txt続柄5, txt家族名5, txt誕生日5, txt備考5, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報6, txt続柄6, txt家族名6, txt誕生日6, txt備考6, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報7, txt続柄7, txt家族名7, txt誕生日7, txt備考7, deldate) Then rtn = False
+        If Not CommitKmfSub(objKmfSub, lngCCD, C_KMFSUB_SUB_家族情報8, txt続柄8, txt家族名8, txt誕生日8, txt備考8, deldate) Then rtn = False
         ' The transaction is committed only when all eight rows succeeded. A single failure rolls
         ' back every row, so the family data is saved all or nothing.
         If rtn = True Then
@@ -112,15 +112,13 @@ Public Class TabPageFamily
                                     ByVal txt続柄 As TextBox, ByVal txt家族名 As TextBox, _
                                     ByVal txt誕生日 As TextBox, ByVal txt備考 As TextBox, _
                                    ByVal deldate As Integer) As Boolean
-        Dim bln As Boolean = False
         ' Slashes are stripped from the birthday so it is stored as bare digits, e.g. "2001/04/05"
         ' becomes "20010405". SetDisplay formats it back with "0000/00/00". An empty box gives an
         ' empty string.
         Dim udtInfo As New clsKMFSUB.FamilyInfo( _
                                 txt続柄.Text.Trim, txt家族名.Text.Trim, _
                                 Replace(txt誕生日.Text.Trim, "/", ""), txt備考.Text.Trim)
-        bln = objKmfSub.CommitFamilyInfo(lngCCD, intSub, udtInfo, deldate)
-        Return bln
+        Return objKmfSub.CommitFamilyInfo(lngCCD, intSub, udtInfo, deldate)
     End Function
 
 #End Region
@@ -248,7 +246,7 @@ Public Class TabPageFamily
         '/// 顧客名
         txt顧客名.Text = udt.mstrNM.Trim
         objKmfSub = New clsKMFSUB(ModH1001AFT_Main.gobjCommDB)
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 1)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報1)
         txt続柄1.Text = udtInfo.Zokugara
         txt家族名1.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -258,7 +256,7 @@ Public Class TabPageFamily
         End If
         txt備考1.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 2)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報2)
         txt続柄2.Text = udtInfo.Zokugara
         txt家族名2.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -268,7 +266,7 @@ Public Class TabPageFamily
         End If
         txt備考2.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 3)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報3)
         txt続柄3.Text = udtInfo.Zokugara
         txt家族名3.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -278,7 +276,7 @@ Public Class TabPageFamily
         End If
         txt備考3.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 4)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報4)
         txt続柄4.Text = udtInfo.Zokugara
         txt家族名4.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -288,7 +286,7 @@ Public Class TabPageFamily
         End If
         txt備考4.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 5)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報5)
         txt続柄5.Text = udtInfo.Zokugara
         txt家族名5.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -298,7 +296,7 @@ Public Class TabPageFamily
         End If
         txt備考5.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 6)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報6)
         txt続柄6.Text = udtInfo.Zokugara
         txt家族名6.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -308,7 +306,7 @@ Public Class TabPageFamily
         End If
         txt備考6.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 7)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報7)
         txt続柄7.Text = udtInfo.Zokugara
         txt家族名7.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -318,7 +316,7 @@ Public Class TabPageFamily
         End If
         txt備考7.Text = udtInfo.Memo
 
-        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, 8)
+        udtInfo = objKmfSub.GetFamilyInfo(udt.mlngCCD, C_KMFSUB_SUB_家族情報8)
         txt続柄8.Text = udtInfo.Zokugara
         txt家族名8.Text = udtInfo.Name
         If udtInfo.BirthDay = 0 Then
@@ -337,13 +335,13 @@ Public Class TabPageFamily
     ''' <remarks></remarks>
     Public Sub TabPage_KeyDown(ByVal e As System.Windows.Forms.KeyEventArgs)
         DebugLog("e.KeyCode=" & e.KeyCode.ToString)
-        If e.KeyCode = 38 Then '↑キー
+        If e.KeyCode = Keys.Up Then '↑キー
             ' Up and Down move backward and forward through tab-stop fields and wrap around at
             ' either end of the page.
             Me.SelectNextControl(Me.ActiveControl, False, True, True, True)
-        ElseIf e.KeyCode = 40 Then '↓キー
+        ElseIf e.KeyCode = Keys.Down Then '↓キー
             Me.SelectNextControl(Me.ActiveControl, True, True, True, True)
-        ElseIf e.KeyCode = 36 Then 'HOMEキー
+        ElseIf e.KeyCode = Keys.Home Then 'HOMEキー
             Dim itemdef As FormDefineXml.項目
             itemdef = Me.ActiveControl.Tag
             If itemdef IsNot Nothing Then
@@ -351,22 +349,21 @@ Public Class TabPageFamily
                     Call HomeKeyDown(itemdef)
                 End If
             End If
-        ElseIf e.KeyCode = 13 Or e.KeyCode = 9 Then 'ENTERキー or TABキー
+        ElseIf e.KeyCode = Keys.Enter Or e.KeyCode = Keys.Tab Then 'ENTERキー or TABキー
             ' Processes pending window messages before the shared NnsErrValueSh flag is checked.
             ' While that flag is True, Enter and Tab leave focus where it is.
             Application.DoEvents()
             If NnsTextBox.NnsTextBox.NnsErrValueSh = False Then
-                Dim b As Boolean
+                Dim blnNext As Boolean
                 ' Unlike Up and Down, this does not wrap. At the last field SelectNextControl
                 ' returns False, and focus moves to nextTabPage instead.
-                b = Me.SelectNextControl(ActiveControl, True, True, True, False)
-                If b = False Then
+                blnNext = Me.SelectNextControl(ActiveControl, True, True, True, False)
+                If blnNext = False Then
                     CType(Me.ParentForm, mFrmH1001AFT).SelectNextTabPage(nextTabPage)
                 End If
             End If
-        ElseIf e.KeyCode = 32 Then
-            ' Key code 32 is the space bar. It toggles only a control whose exact type is
-            ' CheckBox.
+        ElseIf e.KeyCode = Keys.Space Then
+            ' The space bar toggles only a control whose exact type is CheckBox.
             If Me.ActiveControl.GetType() Is GetType(CheckBox) Then
                 CType(Me.ActiveControl, CheckBox).Checked = Not CType(Me.ActiveControl, CheckBox).Checked
             End If
@@ -1014,10 +1011,8 @@ Public Class TabPageFamily
     ''' control as KeyDown instead of being consumed by the form's own dialog-key navigation.
     ''' </summary>
     Private Sub MePreviewKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.PreviewKeyDownEventArgs)
-        Dim ev As Keys
-        ev = e.KeyCode
-        Select Case ev
-            Case 37, 38, 39, 40, 9
+        Select Case e.KeyCode
+            Case Keys.Left, Keys.Up, Keys.Right, Keys.Down, Keys.Tab
                 e.IsInputKey = True
         End Select
     End Sub
