@@ -97,17 +97,17 @@ Public Class Frm顧客検索
         '使用するボタンの設定
         Me.CntFP.mcntFPintF_FUNC(0) = True
         '
-        Me.CntFP.mcntFPintF_FUNC(1) = True
-        Me.CntFP.mcntFPstrL_NAME(1) = "F" & 1
-        Me.CntFP.mcntFPstrB_NAME(1) = "戻る"
-        Me.CntFP.mcntFPcolBColor(1) = Color.LightCoral
-        Me.CntFP.mcntFPcolFColor(1) = Color.Black
+        Me.CntFP.mcntFPintF_FUNC(F終了) = True
+        Me.CntFP.mcntFPstrL_NAME(F終了) = "F" & F終了
+        Me.CntFP.mcntFPstrB_NAME(F終了) = "戻る"
+        Me.CntFP.mcntFPcolBColor(F終了) = Color.LightCoral
+        Me.CntFP.mcntFPcolFColor(F終了) = Color.Black
         '
-        Me.CntFP.mcntFPintF_FUNC(3) = True
-        Me.CntFP.mcntFPstrL_NAME(3) = "F" & 3
-        Me.CntFP.mcntFPstrB_NAME(3) = "中止"
-        Me.CntFP.mcntFPcolBColor(3) = Color.LightPink
-        Me.CntFP.mcntFPcolFColor(3) = Color.Red
+        Me.CntFP.mcntFPintF_FUNC(F中止) = True
+        Me.CntFP.mcntFPstrL_NAME(F中止) = "F" & F中止
+        Me.CntFP.mcntFPstrB_NAME(F中止) = "中止"
+        Me.CntFP.mcntFPcolBColor(F中止) = Color.LightPink
+        Me.CntFP.mcntFPcolFColor(F中止) = Color.Red
         '
         Me.CntFP.mcntFPintF_FUNC(F検索) = True
         Me.CntFP.mcntFPstrL_NAME(F検索) = "F" & F検索
@@ -147,11 +147,11 @@ Public Class Frm顧客検索
     Private Sub CntFP_cntFkey_Down(ByVal e As Integer) Handles CntFP.cntFkey_Down
 
         Select Case e  ' 押されたFキー番号を渡す
-            Case Is = 1
+            Case F終了
                 Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
                 Me.Close()
 
-            Case Is = 3
+            Case F中止
                 subProc_Cancel()
                 Me.Fkey(F選択) = False
                 Me.txt顧客番号.Focus()
@@ -176,8 +176,8 @@ Public Class Frm顧客検索
             Me.dgvBody.Visible = True
         End If
 
-        Me.Fkey(1) = True
-        Me.Fkey(3) = True
+        Me.Fkey(F終了) = True
+        Me.Fkey(F中止) = True
         Me.Fkey(F検索) = True
 
         If Me.dgvBody.RowCount > 0 Then
