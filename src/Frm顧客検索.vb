@@ -215,7 +215,7 @@ Public Class Frm顧客検索
     End Sub
 
 
-    Private Sub dgvSIRKRT_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvBody.CellContentClick
+    Private Sub dgvBody_CellContentClick(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvBody.CellContentClick
         If e.ColumnIndex = 0 Then
             subOutData_Set()
         End If
