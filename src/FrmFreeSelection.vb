@@ -14,13 +14,13 @@ Public Class FrmFreeSelection
 
         ' Each list is read once per form instance. Later selections live in these tables for as
         ' long as the instance does.
-        dtFree91 = GetFreeSelectionData(91)
-        dtFree92 = GetFreeSelectionData(92)
-        dtFree93 = GetFreeSelectionData(93)
-        dtFree94 = GetFreeSelectionData(94)
-        dtFree95 = GetFreeSelectionData(95)
-        dtFree96 = GetFreeSelectionData(96)
-        dtFree97 = GetFreeSelectionData(97)
+        dtFree91 = GetFreeSelectionData(C_Main_自由1)
+        dtFree92 = GetFreeSelectionData(C_Main_自由2)
+        dtFree93 = GetFreeSelectionData(C_Main_自由3)
+        dtFree94 = GetFreeSelectionData(C_Main_自由4)
+        dtFree95 = GetFreeSelectionData(C_Main_自由5)
+        dtFree96 = GetFreeSelectionData(C_Main_自由6)
+        dtFree97 = GetFreeSelectionData(C_Main_自由7)
 
     End Sub
 
@@ -290,19 +290,19 @@ Public Class FrmFreeSelection
         Dim result As DataTable
 
         Select Case mainCd
-            Case 91
+            Case C_Main_自由1
                 result = dtFree91
-            Case 92
+            Case C_Main_自由2
                 result = dtFree92
-            Case 93
+            Case C_Main_自由3
                 result = dtFree93
-            Case 94
+            Case C_Main_自由4
                 result = dtFree94
-            Case 95
+            Case C_Main_自由5
                 result = dtFree95
-            Case 96
+            Case C_Main_自由6
                 result = dtFree96
-            Case 97
+            Case C_Main_自由7
                 result = dtFree97
             Case Else
                 ' Any other code gets a new empty table, so a selection made against it is not
