@@ -33,7 +33,7 @@ Public Class FrmFreeSelection
         Dim dt As DataTable = DataTable4Main(mainCd)
 
         Dim dr As DataRow
-        Dim dtFind As DataRow
+        Dim drFind As DataRow
 
         Dim val As Integer
 
@@ -45,11 +45,11 @@ Public Class FrmFreeSelection
 
         For Each val In data
 
-            dtFind = dt.Rows.Find(New Object() {val})
+            drFind = dt.Rows.Find(New Object() {val})
 
-            If dtFind IsNot Nothing Then
-                dtFind("SEL") = 1
-                strs.Add(CStr(dtFind("NM")))
+            If drFind IsNot Nothing Then
+                drFind("SEL") = 1
+                strs.Add(CStr(drFind("NM")))
             End If
 
         Next
