@@ -54,7 +54,7 @@ Namespace Global.FrmKMF_Out
 
         ''' <summary>出力フォルダ (設定の CSV 書込フォルダ、相対パスは実行フォルダから)</summary>
         Private Function fnc出力先() As String
-            Dim strPath As String = If(CStr(CommDB.Xml初期設定.XmlCSV_WRITE_PATH), "").Trim
+            Dim strPath As String = If(CommDB.Xml初期設定.XmlCSV_WRITE_PATH, "").Trim
             If Not Path.IsPathRooted(strPath) Then strPath = Path.Combine(If(CommDB.mstrPATH, ""), strPath)
             Return strPath
         End Function
