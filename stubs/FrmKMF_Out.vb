@@ -18,7 +18,7 @@ Namespace Global.FrmKMF_Out
         Public mintInMode As Integer
 
         ' mbln有効 の添字 → KMF 列 (空は未使用。60 は登録日とメモ2 が共用)
-        Private Shared ReadOnly mstrSlot() As String = {"",
+        Private Shared ReadOnly mstr列名() As String = {"",
             "KAISYA", "CD", "CCD", "NM", "KANA", "TEL", "KEITAI", "FAX", "MAIL", "MAIL1",
             "ZIPCD", "ADDR1", "ADDR2", "ADDR3", "OYACD", "TENPO", "TANTO", "SYOKAISYA", "NYUKAI", "SEX",
             "MARR", "TYMD", "SYKGYO", "CHIKU", "RANK", "SKUBN1", "SKUBN2", "SKUBN3", "SKUBN4", "SKUBN5",
@@ -63,8 +63,8 @@ Namespace Global.FrmKMF_Out
         Private Function fnc出力列() As List(Of String)
             Dim lst As New List(Of String)
             If mblnIn有効 Is Nothing Then Return lst
-            For i As Integer = 1 To Math.Min(mblnIn有効.Length - 1, mstrSlot.Length - 1)
-                If mblnIn有効(i) AndAlso mstrSlot(i) <> "" Then lst.AddRange(mstrSlot(i).Split(","c))
+            For i As Integer = 1 To Math.Min(mblnIn有効.Length - 1, mstr列名.Length - 1)
+                If mblnIn有効(i) AndAlso mstr列名(i) <> "" Then lst.AddRange(mstr列名(i).Split(","c))
             Next
             Return lst
         End Function
