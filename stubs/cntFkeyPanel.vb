@@ -83,21 +83,21 @@ Namespace Global.cntFkeyPanel
             If mcntFPintF_FUNC(k) Then RaiseEvent cntFkey_Down(k)
         End Sub
 
-        Private Function fncSlot(ByVal sender As Object) As Integer
+        Private Function fncキー番号(ByVal sender As Object) As Integer
             Return (mintPage - 1) * 12 + Array.IndexOf(mbtn, sender) + 1
         End Function
 
         Private Sub subBtn_Click(ByVal sender As Object, ByVal e As EventArgs)
-            Dim k As Integer = fncSlot(sender)
+            Dim k As Integer = fncキー番号(sender)
             If mcntFPintF_FUNC(k) Then RaiseEvent cntFkey_Down(k)
         End Sub
 
         Private Sub subBtn_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent cntFkey_Mouse(True, fncSlot(sender))
+            RaiseEvent cntFkey_Mouse(True, fncキー番号(sender))
         End Sub
 
         Private Sub subBtn_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent cntFkey_Mouse(False, fncSlot(sender))
+            RaiseEvent cntFkey_Mouse(False, fncキー番号(sender))
         End Sub
 
         ' 他の画面で Shift を離した時は、戻った時に通常ページへ
