@@ -32,7 +32,7 @@ Namespace Global.cntFkeyPanel
             Me.Controls.Add(mlblMsg)
             For i As Integer = 0 To 11
                 mlbl(i) = New Label With {.AutoSize = False, .TextAlign = ContentAlignment.BottomCenter}
-                mbtn(i) = New Button With {.TabStop = False, .Tag = Nothing}
+                mbtn(i) = New Button With {.TabStop = False}
                 AddHandler mbtn(i).Click, AddressOf subBtn_Click
                 AddHandler mbtn(i).MouseEnter, AddressOf subBtn_MouseEnter
                 AddHandler mbtn(i).MouseLeave, AddressOf subBtn_MouseLeave
