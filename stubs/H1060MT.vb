@@ -77,8 +77,7 @@ Namespace Global.H1060MT
                     Return False
                 End If
                 Dim cnn As OracleConnection = objCommDB.mcnnMate
-                Dim strSQL As String = "UPDATE ZIPMF SET NM1 = :NM1, NM2 = :NM2 WHERE CD = :CD"
-                Dim cmd As New OracleCommand(strSQL, cnn)
+                Dim cmd As New OracleCommand("UPDATE ZIPMF SET NM1 = :NM1, NM2 = :NM2 WHERE CD = :CD", cnn)
                 cmd.Parameters.Add(New OracleParameter("NM1", strNM1))
                 cmd.Parameters.Add(New OracleParameter("NM2", strNM2))
                 cmd.Parameters.Add(New OracleParameter("CD", intZip_CD))
