@@ -32,7 +32,7 @@ Namespace Global.cntFkeyPanel
             Me.Controls.Add(mlblMsg)
             For i As Integer = 0 To 11
                 mlbl(i) = New Label With {.AutoSize = False, .TextAlign = ContentAlignment.BottomCenter}
-                mbtn(i) = New Button With {.TabStop = False, .Tag = Nothing}
+                mbtn(i) = New Button With {.TabStop = False}
                 AddHandler mbtn(i).Click, AddressOf subBtn_Click
                 AddHandler mbtn(i).MouseEnter, AddressOf subBtn_MouseEnter
                 AddHandler mbtn(i).MouseLeave, AddressOf subBtn_MouseLeave
@@ -83,21 +83,21 @@ Namespace Global.cntFkeyPanel
             If mcntFPintF_FUNC(k) Then RaiseEvent cntFkey_Down(k)
         End Sub
 
-        Private Function fncSlot(ByVal sender As Object) As Integer
+        Private Function fncキー番号(ByVal sender As Object) As Integer
             Return (mintPage - 1) * 12 + Array.IndexOf(mbtn, sender) + 1
         End Function
 
         Private Sub subBtn_Click(ByVal sender As Object, ByVal e As EventArgs)
-            Dim k As Integer = fncSlot(sender)
+            Dim k As Integer = fncキー番号(sender)
             If mcntFPintF_FUNC(k) Then RaiseEvent cntFkey_Down(k)
         End Sub
 
         Private Sub subBtn_MouseEnter(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent cntFkey_Mouse(True, fncSlot(sender))
+            RaiseEvent cntFkey_Mouse(True, fncキー番号(sender))
         End Sub
 
         Private Sub subBtn_MouseLeave(ByVal sender As Object, ByVal e As EventArgs)
-            RaiseEvent cntFkey_Mouse(False, fncSlot(sender))
+            RaiseEvent cntFkey_Mouse(False, fncキー番号(sender))
         End Sub
 
         ' 他の画面で Shift を離した時は、戻った時に通常ページへ
